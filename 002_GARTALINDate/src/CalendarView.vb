@@ -1,0 +1,61 @@
+Imports GARTALIN.Windows.Forms
+
+Public Class CalendarView
+
+    Public Enum ViewMode
+        StyleOne = 0
+        StyleTwo = 1
+        StyleThree = 2
+    End Enum
+
+    Private pdrViewMode As ViewMode = ViewMode.StyleOne
+    Public Property CalendarViewMode() As ViewMode
+        Get
+            Return pdrViewMode
+        End Get
+        Set(ByVal value As ViewMode)
+            pdrViewMode = value
+
+            Me.pdlyViewChange()
+        End Set
+    End Property
+
+
+    Private Sub pdlyViewChange()
+        Select Case Me.pdrViewMode
+            Case ViewMode.StyleOne
+                Me.tlpMonthView.SetRowSpan(Me.btnNextMonth, 1)
+                Me.tlpMonthView.SetRowSpan(Me.btnPrevMonth, 1)
+
+                Me.tlpMonthView.SetColumn(Me.btnCurrentMonth, 0)
+                Me.tlpMonthView.SetColumnSpan(Me.btnCurrentMonth, 3)
+
+                Me.tlpMonthView.SetColumn(Me.tlpMonth, 0)
+                Me.tlpMonthView.SetColumnSpan(Me.tlpMonth, 3)
+
+            Case ViewMode.StyleTwo
+                Me.tlpMonthView.SetColumnSpan(Me.btnCurrentMonth, 1)
+                Me.tlpMonthView.SetColumn(Me.btnCurrentMonth, 1)
+
+                Me.tlpMonthView.SetRowSpan(Me.btnNextMonth, 2)
+                Me.tlpMonthView.SetRowSpan(Me.btnPrevMonth, 2)
+
+                Me.tlpMonthView.SetColumn(Me.tlpMonth, 0)
+                Me.tlpMonthView.SetColumnSpan(Me.tlpMonth, 3)
+
+            Case ViewMode.StyleThree
+                Me.tlpMonthView.SetColumnSpan(Me.btnCurrentMonth, 1)
+                Me.tlpMonthView.SetColumn(Me.btnCurrentMonth, 1)
+
+                Me.tlpMonthView.SetColumnSpan(Me.tlpMonth, 1)
+                Me.tlpMonthView.SetColumn(Me.tlpMonth, 1)
+
+                Me.tlpMonthView.SetRowSpan(Me.btnNextMonth, 3)
+                Me.tlpMonthView.SetRowSpan(Me.btnPrevMonth, 3)
+
+        End Select
+
+    End Sub
+
+
+End Class

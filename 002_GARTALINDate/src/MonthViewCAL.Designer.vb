@@ -1,0 +1,50 @@
+Partial Class MonthViewCAL
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents tblMain As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tblViewer As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tblCalendar As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tblConversions As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents DToday As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DMonth As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents tblDays As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents DPrevMonth As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DNextMonth As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents WeekdayButton7 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents WeekdayButton6 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents WeekdayButton5 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents WeekdayButton4 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents WeekdayButton3 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents WeekdayButton2 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents WeekdayButton1 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton1 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton2 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton3 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton4 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton5 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton6 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton7 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton8 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton9 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton10 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton11 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton12 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton13 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton14 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton15 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton16 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton17 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton18 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton19 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton20 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton21 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton22 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton23 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton24 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton25 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton26 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton27 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton28 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton29 As GARTALIN.Windows.Forms.CButton
+    Friend WithEvents DateButton30 As GARTALIN.Windows.Forms.CButton
+End Class
