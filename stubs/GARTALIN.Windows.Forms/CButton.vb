@@ -7,6 +7,7 @@ Namespace GARTALIN.Windows.Forms
 
         Public Enum eFillType
             Solid
+            ColorFillSolid
             GradientLinear
             GradientPath
         End Enum
