@@ -13,12 +13,18 @@ End Module
 Public Class ExampleForm
     Inherits Form
 
-    Friend ReadOnly CalendarView As New CalendarView With {.Dock = DockStyle.Fill}
+    Friend ReadOnly CalendarView As New CalendarView With {.Dock = DockStyle.Left, .Width = 460}
+    Friend WithEvents MonthView As New MonthViewCAL With {.Dock = DockStyle.Fill}
 
     Public Sub New()
         Text = "GARTALIN.Date example"
-        ClientSize = New Size(460, 380)
+        ClientSize = New Size(820, 380)
+        Controls.Add(MonthView)
         Controls.Add(CalendarView)
+    End Sub
+
+    Private Sub MonthView_DayClick(sender As Object, e As EventArgs) Handles MonthView.DayClick
+        Console.WriteLine("MonthViewCAL DayClick: SelectedDate=" & MonthView.SelectedDate & " qDate=" & MonthView.qDate.ToString("yyyy-MM-dd"))
     End Sub
 
 End Class

@@ -10,8 +10,8 @@ Partial Public Class MonthViewCAL
 
     ''' <summary>
     ''' Handles all 42 day cells (six weeks of seven days). The sender arrives in e and the
-    ''' EventArgs in s. Each cell's Text must be "dd/MM/yyyy" in the active calendar, or ParseExact
-    ''' throws.
+    ''' EventArgs in s. Each cell's Tag holds its date as "yyyy/MM/dd" in the active calendar, as
+    ''' FillDayCells writes it.
     ''' </summary>
     Private Sub OnSelectedDateClick(ByVal e As Object, ByVal s As System.EventArgs) Handles _
             DM1.Click, DM2.Click, DM3.Click, DM4.Click, DM5.Click, DM6.Click, DM7.Click, DM8.Click, DM9.Click, DM10.Click,
@@ -20,7 +20,7 @@ Partial Public Class MonthViewCAL
             DM29.Click, DM30.Click, DM31.Click, DM32.Click, DM33.Click, DM34.Click, DM35.Click, DM36.Click, DM37.Click,
             DM38.Click, DM39.Click, DM40.Click, DM41.Click, DM42.Click
         Dim sSelecctedDate As String
-        sSelecctedDate = e.text
+        sSelecctedDate = e.Tag
         _caption = sSelecctedDate
 
         Dim adate As DateTime
@@ -28,14 +28,14 @@ Partial Public Class MonthViewCAL
         ' qDate and _caption are set before DayClick is raised, so handlers can read the chosen
         ' date.
         If Me.CalenderType = CalendarStyle.Gregorian Then
-            adate = DateTime.ParseExact(e.text, "dd/MM/yyyy", _gregorianCulture)
+            adate = DateTime.ParseExact(sSelecctedDate, "yyyy/MM/dd", _gregorianCulture)
             btnSelected.RightToLeft = System.Windows.Forms.RightToLeft.No
 
 
             btnSelected.Text = "Selected Date: " & sSelecctedDate
             qDate = adate
         ElseIf Me.CalenderType = CalendarStyle.Hijri Then
-            adate = DateTime.ParseExact(e.text, "dd/MM/yyyy", _hijriCulture)
+            adate = DateTime.ParseExact(sSelecctedDate, "yyyy/MM/dd", _hijriCulture)
             ' Hijri cells are shifted by _dayOffset days, so the shift is removed after parsing to
             ' get qDate.
             adate = adate.AddDays(-1 * _dayOffset)
@@ -235,19 +235,19 @@ Partial Public Class MonthViewCAL
             ' fields, so switching calendars keeps the others.
             If Me.CalenderType = CalendarStyle.Gregorian Then
                 _gregorianMonth = CType(btnT.Text, Integer)
-                _dayIndex = CType(sender.text, Integer)
+                _dayIndex = CType(sender.Tag, Integer)
             ElseIf Me.CalenderType = CalendarStyle.Hijri Then
                 _firstDayOfWeek = CType(btnT.Text, Integer)
-                _hijriMonth = CType(sender.text, Integer)
+                _hijriMonth = CType(sender.Tag, Integer)
             Else
 
                 _jalaliYear = CType(btnT.Text, Integer)
-                _columnCount = CType(sender.text, Integer)
+                _columnCount = CType(sender.Tag, Integer)
 
 
             End If
             ' The day grid is rebuilt for the chosen year and month after the fields are stored.
-            RefreshCalendar(CType(btnT.Text, Integer), CType(sender.Text, Integer))
+            RefreshCalendar(CType(btnT.Text, Integer), CType(sender.Tag, Integer))
         ElseIf _viewMode = ViewMode.Decade Then
             ' The clicked button holds a single year. It becomes the title that Year view and the
             ' next zoom-out read.
@@ -348,14 +348,14 @@ Partial Public Class MonthViewCAL
 
     ''' <summary>
     ''' Jumps straight back to the current month from Year, Decade or Century view. It clears
-    ''' _cachedDayOffset first so setContextByGeneralDate starts without a cached shift.
+    ''' _cachedDayOffset first so GetToday starts without a cached shift.
     ''' </summary>
     Private Sub OnMonthViewClick(ByVal e As Object, ByVal s As System.EventArgs) Handles btnToday.Click
         _cachedDayOffset = 0
         _viewMode = ViewMode.Month
 
 
-        setContextByGeneralDate()
+        GetToday()
 
         btnSelected.Visible = False
 
@@ -378,9 +378,9 @@ Partial Public Class MonthViewCAL
     Private Sub OnMonthDayClick(ByVal e As Object, ByVal s As System.EventArgs) Handles DToday.Click
         _cachedDayOffset = 0
 
-        setContextByGeneralDate()
+        GetToday()
 
-        ' _caption is set after setContextByGeneralDate, so DayClick handlers see the clicked
+        ' _caption is set after GetToday, so DayClick handlers see the clicked
         ' text.
         _caption = e.text
 

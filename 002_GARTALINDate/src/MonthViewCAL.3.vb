@@ -9,22 +9,22 @@ Partial Public Class MonthViewCAL
     Inherits UserControl
 #Region "Calendar Navigation"
     Private Sub NavigateNext(ByVal e As Object, ByVal s As System.EventArgs) Handles DNextMonth.Click, DNext.Click, GlassButton4.Click
-        ' The step is stored in the field before ShiftYearMonth gets it. Forward is always +1
+        ' The step is stored in the field before NextMonth gets it. Forward is always +1
         ' month, one step per click.
         _cachedDayOffset = 1
         If CalendarViewMode = ViewMode.Month Then
             If CalenderType = CalendarStyle.Gregorian Then
-                ' ShiftYearMonth returns a slash-separated string. Its first two fields go to
+                ' NextMonth moves the year and month fields and returns them as a slash-separated string. Its first two fields go to
                 ' RefreshCalendar in the same order.
-                Dim parts = ShiftYearMonth(_gregorianMonth, _dayIndex, _cachedDayOffset).Split("/")
+                Dim parts = NextMonth(_gregorianMonth, _dayIndex, _cachedDayOffset).Split("/")
                 RefreshCalendar(parts(0), parts(1))
             ElseIf CalenderType = CalendarStyle.Hijri Then
                 ' The Hijri view passes its own fields, so moving here leaves the Gregorian and
                 ' Jalali state alone.
-                Dim parts = ShiftYearMonth(_firstDayOfWeek, _hijriMonth, _cachedDayOffset).Split("/")
+                Dim parts = NextMonth(_firstDayOfWeek, _hijriMonth, _cachedDayOffset).Split("/")
                 RefreshCalendar(parts(0), parts(1))
             ElseIf CalenderType = CalendarStyle.Jalali Then
-                Dim parts = ShiftYearMonth(_jalaliYear, _columnCount, _cachedDayOffset).Split("/")
+                Dim parts = NextMonth(_jalaliYear, _columnCount, _cachedDayOffset).Split("/")
                 RefreshCalendar(parts(0), parts(1))
             End If
         ElseIf CalendarViewMode = ViewMode.Year Then
@@ -81,17 +81,17 @@ Partial Public Class MonthViewCAL
         End If
     End Sub
     Private Sub NavigatePrevious(ByVal e As Object, ByVal s As System.EventArgs) Handles DPrevMonth.Click, DPrev.Click, GlassButton3.Click
-        ' Backward is always -1 month and goes through the same ShiftYearMonth path as forward.
+        ' Backward is always -1 month and goes through the same NextMonth path as forward.
         _cachedDayOffset = -1
         If CalendarViewMode = ViewMode.Month Then
             If CalenderType = CalendarStyle.Gregorian Then
-                Dim parts = ShiftYearMonth(_gregorianMonth, _dayIndex, _cachedDayOffset).Split("/")
+                Dim parts = NextMonth(_gregorianMonth, _dayIndex, _cachedDayOffset).Split("/")
                 RefreshCalendar(parts(0), parts(1))
             ElseIf CalenderType = CalendarStyle.Hijri Then
-                Dim parts = ShiftYearMonth(_firstDayOfWeek, _hijriMonth, _cachedDayOffset).Split("/")
+                Dim parts = NextMonth(_firstDayOfWeek, _hijriMonth, _cachedDayOffset).Split("/")
                 RefreshCalendar(parts(0), parts(1))
             ElseIf CalenderType = CalendarStyle.Jalali Then
-                Dim parts = ShiftYearMonth(_jalaliYear, _columnCount, _cachedDayOffset).Split("/")
+                Dim parts = NextMonth(_jalaliYear, _columnCount, _cachedDayOffset).Split("/")
                 RefreshCalendar(parts(0), parts(1))
             End If
         ElseIf CalendarViewMode = ViewMode.Year Then
@@ -176,7 +176,7 @@ Partial Public Class MonthViewCAL
         End Get
         Set(ByVal value As Font)
             _titleFont = value
-            AppearanceDefualt()
+            UpdateFonts()
         End Set
     End Property
     <Category("Calendar Appearance")>
@@ -186,7 +186,7 @@ Partial Public Class MonthViewCAL
         End Get
         Set(ByVal value As Font)
             _dayFont = value
-            AppearanceDefualt()
+            UpdateFonts()
         End Set
     End Property
     <Category("Calendar Appearance")>
@@ -196,7 +196,7 @@ Partial Public Class MonthViewCAL
         End Get
         Set(ByVal value As Font)
             _dayFont2 = value
-            DaysAppearanceDefualt()
+            GetToday()
         End Set
     End Property
     <Category("Calendar Appearance")>
@@ -206,7 +206,7 @@ Partial Public Class MonthViewCAL
         End Get
         Set(ByVal value As Font)
             _prevMonthDaysFont = value
-            DaysAppearanceDefualt()
+            GetToday()
         End Set
     End Property
     <Category("Calendar Appearance")>
@@ -216,7 +216,7 @@ Partial Public Class MonthViewCAL
         End Get
         Set(ByVal value As Font)
             _nextMonthDaysFont = value
-            DaysAppearanceDefualt()
+            GetToday()
         End Set
     End Property
     <Category("Calendar Appearance")>
@@ -226,7 +226,7 @@ Partial Public Class MonthViewCAL
         End Get
         Set(ByVal value As Font)
             _yearFont = value
-            AppearanceDefualt()
+            UpdateFonts()
         End Set
     End Property
     <Category("Calendar Appearance")>
@@ -236,7 +236,7 @@ Partial Public Class MonthViewCAL
         End Get
         Set(ByVal value As Font)
             _buttonFont = value
-            AppearanceDefualt()
+            UpdateFonts()
         End Set
     End Property
     <Category("Calendar Appearance")>
@@ -246,7 +246,7 @@ Partial Public Class MonthViewCAL
         End Get
         Set(ByVal value As Color)
             _backColor = value
-            DaysAppearanceDefualt()
+            GetToday()
         End Set
     End Property
     <Category("Calendar Appearance")>
@@ -256,7 +256,7 @@ Partial Public Class MonthViewCAL
         End Get
         Set(ByVal value As Color)
             _foreColor = value
-            DaysAppearanceDefualt()
+            GetToday()
         End Set
     End Property
     <Category("Calendar Appearance")>
@@ -266,7 +266,7 @@ Partial Public Class MonthViewCAL
         End Get
         Set(ByVal value As Color)
             _borderColor = value
-            DaysAppearanceDefualt()
+            GetToday()
         End Set
     End Property
     <Category("Calendar Appearance")>
@@ -276,7 +276,7 @@ Partial Public Class MonthViewCAL
         End Get
         Set(ByVal value As Color)
             _holidaysColor = value
-            DaysAppearanceDefualt()
+            GetToday()
         End Set
     End Property
     <Category("Calendar Options")>
@@ -290,7 +290,7 @@ Partial Public Class MonthViewCAL
             _calendarStyle = value
             RefreshWeekdayHeaders()
             UpdateTodayButton()
-            DaysAppearanceDefualt()
+            GetToday()
         End Set
     End Property
     <Category("Calendar Options")>
@@ -300,7 +300,7 @@ Partial Public Class MonthViewCAL
         End Get
         Set(ByVal value As Boolean)
             _showHolidays = value
-            DaysAppearanceDefualt()
+            GetToday()
         End Set
     End Property
     <Category("Calendar Options")>
@@ -310,7 +310,7 @@ Partial Public Class MonthViewCAL
         End Get
         Set(ByVal value As Boolean)
             _showEvents = value
-            DaysAppearanceDefualt()
+            GetToday()
         End Set
     End Property
     <Category("Calendar Options")>
@@ -323,7 +323,7 @@ Partial Public Class MonthViewCAL
             ' rebuilt.
             _firstWeekDay = value
             RefreshWeekdayHeaders()
-            DaysAppearanceDefualt()
+            GetToday()
         End Set
     End Property
     <Category("Calendar Options")>
@@ -344,7 +344,7 @@ Partial Public Class MonthViewCAL
         End Get
         Set(ByVal value As WeekDayGregorian)
             _weekStartDay = value
-            DaysAppearanceDefualt()
+            GetToday()
         End Set
     End Property
     <Category("Calendar Options")>
@@ -354,7 +354,7 @@ Partial Public Class MonthViewCAL
         End Get
         Set(ByVal value As WeekDayGregorian)
             _weekEndDay = value
-            DaysAppearanceDefualt()
+            GetToday()
         End Set
     End Property
     <Category("Calendar Options")>
@@ -366,7 +366,7 @@ Partial Public Class MonthViewCAL
         Set(ByVal value As Boolean)
             _conversionsExpanded = value
             ' The conversion area is shown or hidden at once when this is set.
-            CheckConversions()
+            ToggleConversionLayout()
         End Set
     End Property
     <Category("Calendar Options")>
@@ -378,7 +378,7 @@ Partial Public Class MonthViewCAL
         Set(ByVal value As Boolean)
             _eventsExpanded = value
             ' The events area is updated at once when this is set.
-            ShowEventsOrNot()
+            ToggleEventLayout()
         End Set
     End Property
     <Category("Calendar Options")>

@@ -18,7 +18,7 @@ Partial Public Class MonthViewCAL
             _dayOffset = value
             _cachedDayOffset = 0
             UpdateTodayButton()
-            txtMonthYearGenerator()
+            GetToday()
             ' The earlier selection was computed with the old offset, so it is hidden and its
             ' column in tblConversions is collapsed to zero width.
             btnSelected.Visible = False
@@ -40,7 +40,7 @@ Partial Public Class MonthViewCAL
         End Get
         Set(ByVal value As TodaySign)
             _todayMark = value
-            txtMonthYearGenerator()
+            GetToday()
         End Set
     End Property
 
@@ -51,7 +51,7 @@ Partial Public Class MonthViewCAL
         End Get
         Set(ByVal value As Color)
             _todayBackColor = value
-            txtMonthYearGenerator()
+            GetToday()
         End Set
     End Property
 
@@ -62,7 +62,7 @@ Partial Public Class MonthViewCAL
         End Get
         Set(ByVal value As Color)
             _daysBackColor = value
-            txtMonthYearGenerator()
+            GetToday()
         End Set
     End Property
 
@@ -73,7 +73,7 @@ Partial Public Class MonthViewCAL
         End Get
         Set(ByVal value As Color)
             _daysTitleBackColor = value
-            txtMonthYearGenerator()
+            GetToday()
         End Set
     End Property
 

@@ -232,7 +232,7 @@ Partial Public Class MonthViewCAL
                 End If
         End Select
         ' An entirely blank grid ends the method here. That skips neighbour days, holiday colours
-        ' and RefreshDays.
+        ' and UpdateToday.
         Dim isIt As Boolean = False
 
         For I As Integer = 1 To 42
@@ -257,7 +257,7 @@ Partial Public Class MonthViewCAL
             Dim v() As String
             ' v(0) and v(1) are used as the neighbouring month's year and month. The string parts
             ' reach the day-count calls through implicit conversion.
-            v = PrevNext(year, month, -1).Split("/")
+            v = PrevMonth(year, month, -1).Split("/")
 
             Dim theDaysInPrevMonth As Integer = 0
             ' The day count must come from the same calendar the grid is shown in, since month
@@ -276,14 +276,14 @@ Partial Public Class MonthViewCAL
                 tblDays.Controls("D" & I).Text = theDaysInPrevMonth - allrowsBeMe + I
                 tblDays.Controls("D" & I).Tag = v(0) & "/" & Format(CInt(v(1)), "00") & "/" & Format(theDaysInPrevMonth - allrowsBeMe + I, "00")
                 tblDays.Controls("D" & I).ForeColor = _foreColor
-                tblDays.Controls("D" & I).Font = _prevMonthFont
+                tblDays.Controls("D" & I).Font = _prevMonthDaysFont
             Next
         End If
         If ShowNextMonth = True Then
             Dim allrowsBeMe As Integer = 0
 
             Dim v() As String
-            v = PrevNext(year, month, 2).Split("/")
+            v = NextMonth(year, month, 1).Split("/")
 
             Dim theDaysInPrevMonth As Integer = 0
             If CalenderType = CalendarStyle.Gregorian Then
@@ -308,7 +308,7 @@ Partial Public Class MonthViewCAL
                 tblDays.Controls("D" & (42 - allrowsBeMe + I)).Text = Format(I, "00")
                 tblDays.Controls("D" & (42 - allrowsBeMe + I)).Tag = v(0) & "/" & Format(CInt(v(1)), "00") & "/" & Format(I, "00")
                 tblDays.Controls("D" & (42 - allrowsBeMe + I)).ForeColor = _borderColor
-                tblDays.Controls("D" & (42 - allrowsBeMe + I)).Font = _nextMonthFont
+                tblDays.Controls("D" & (42 - allrowsBeMe + I)).Font = _nextMonthDaysFont
             Next
         End If
 
@@ -320,14 +320,14 @@ Partial Public Class MonthViewCAL
                 ' holiday value 7 give column 6, so D6, D13 up to D41.
                 Dim _intDay As Integer = CInt(FirstHoliday - WeekStartDay) + 1
                 For I As Integer = 0 To 5
-                    tblDays.Controls("D" & _intDay + (7 * I)).ForeColor = _holidayColor
+                    tblDays.Controls("D" & _intDay + (7 * I)).ForeColor = _holidaysColor
                 Next
             Else
                 ' This wraps past the end of the week. Start value 2 and holiday value 1 give 7 -
                 ' 2 + 1 + 1 = 7, so D7 up to D42.
                 Dim _intDay As Integer = 7 - WeekStartDay + FirstHoliday + 1
                 For I As Integer = 0 To 5
-                    tblDays.Controls("D" & _intDay + (7 * I)).ForeColor = _holidayColor
+                    tblDays.Controls("D" & _intDay + (7 * I)).ForeColor = _holidaysColor
                 Next
             End If
         End If
@@ -337,18 +337,18 @@ Partial Public Class MonthViewCAL
             If SecondHoliday >= WeekStartDay Then
                 Dim _intDay As Integer = CInt(SecondHoliday - WeekStartDay) + 1
                 For I As Integer = 0 To 5
-                    tblDays.Controls("D" & _intDay + (7 * I)).ForeColor = _holidayColor
+                    tblDays.Controls("D" & _intDay + (7 * I)).ForeColor = _holidaysColor
                 Next
             Else
                 Dim _intDay As Integer = 7 - WeekStartDay + SecondHoliday + 1
                 For I As Integer = 0 To 5
-                    tblDays.Controls("D" & _intDay + (7 * I)).ForeColor = _holidayColor
+                    tblDays.Controls("D" & _intDay + (7 * I)).ForeColor = _holidaysColor
                 Next
             End If
         End If
 
         ' This runs only when the grid had at least one filled cell.
-        RefreshDays()
+        UpdateToday()
     End Sub
 
 End Class

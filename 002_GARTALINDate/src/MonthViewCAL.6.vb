@@ -17,10 +17,10 @@ Partial Public Class MonthViewCAL
 
     Private Sub UpdateToday() Handles tblDays.SizeChanged
         Dim J As Integer
-        ' 42 cells are six rows of seven days. The loop stops at the first missing "DayN" button,
+        ' 42 cells are six rows of seven days. The loop stops at the first missing "DN" button,
         ' so no later cells are updated.
         For J = 1 To 42
-            Dim Cmd As Windows.Forms.CButton = tblDays.Controls("Day" & J)
+            Dim Cmd As Windows.Forms.CButton = tblDays.Controls("D" & J)
             If Cmd Is Nothing Then Exit Sub
             ' The image area is kept 20 px narrower and 6 px shorter than its button, and is
             ' recalculated on every resize of tblDays.
@@ -28,7 +28,7 @@ Partial Public Class MonthViewCAL
             ' Today is the cell whose Tag equals DToday.Tag, and TodayMark picks how it is marked.
             ' Every other cell gets its image cleared and DaysBackColor restored.
             If TodayMark = TodaySign.Image Then
-                If tblDays.Controls("Day" & J).Tag = DToday.Tag Then
+                If tblDays.Controls("D" & J).Tag = DToday.Tag Then
                     Cmd.Image = My.Resources.AppResources.TodaySe
                     Cmd.ColorFillSolid = TodayBackColor
                 Else
@@ -36,7 +36,7 @@ Partial Public Class MonthViewCAL
                     Cmd.ColorFillSolid = DaysBackColor
                 End If
             ElseIf TodayMark = TodaySign.Italic Then
-                If tblDays.Controls("Day" & J).Tag = DToday.Tag Then
+                If tblDays.Controls("D" & J).Tag = DToday.Tag Then
                     Cmd.Image = Nothing
                     ' The marked font takes its name and size from _dayFont2, so _dayFont2 must be
                     ' set before tblDays first resizes.
@@ -47,7 +47,7 @@ Partial Public Class MonthViewCAL
                     Cmd.ColorFillSolid = DaysBackColor
                 End If
             ElseIf TodayMark = TodaySign.Bold Then
-                If tblDays.Controls("Day" & J).Tag = DToday.Tag Then
+                If tblDays.Controls("D" & J).Tag = DToday.Tag Then
                     Cmd.Image = Nothing
                     Cmd.Font = New Font(_dayFont2.Name, _dayFont2.Size, FontStyle.Bold)
                     Cmd.ColorFillSolid = TodayBackColor
@@ -56,7 +56,7 @@ Partial Public Class MonthViewCAL
                     Cmd.ColorFillSolid = DaysBackColor
                 End If
             ElseIf TodayMark = TodaySign.Bold_Italic Then
-                If tblDays.Controls("Day" & J).Tag = DToday.Tag Then
+                If tblDays.Controls("D" & J).Tag = DToday.Tag Then
                     Cmd.Image = Nothing
                     Cmd.Font = New Font(_dayFont2.Name, _dayFont2.Size, FontStyle.Bold Or FontStyle.Italic)
                     Cmd.ColorFillSolid = TodayBackColor
@@ -65,7 +65,7 @@ Partial Public Class MonthViewCAL
                     Cmd.ColorFillSolid = DaysBackColor
                 End If
             ElseIf TodayMark = TodaySign.Underline Then
-                If tblDays.Controls("Day" & J).Tag = DToday.Tag Then
+                If tblDays.Controls("D" & J).Tag = DToday.Tag Then
                     Cmd.Image = Nothing
                     Cmd.Font = New Font(_dayFont2.Name, _dayFont2.Size, FontStyle.Underline)
                     Cmd.ColorFillSolid = TodayBackColor
@@ -75,7 +75,7 @@ Partial Public Class MonthViewCAL
                 End If
             Else
                 ' Any other TodayMark value marks today by back color alone.
-                If tblDays.Controls("Day" & J).Tag = DToday.Tag Then
+                If tblDays.Controls("D" & J).Tag = DToday.Tag Then
                     Cmd.Image = Nothing
                     Cmd.ColorFillSolid = TodayBackColor
                 Else
@@ -92,19 +92,18 @@ Partial Public Class MonthViewCAL
     ''' </summary>
     Private Sub GetToday()
         _cachedDayOffset = 0
-        ' The formatted string converts implicitly to an Integer, so a "yyyyMMdd" result is stored
-        ' as an eight-digit number.
-        _dayIndex = Now.ToString("yyyyMMdd", _gregorianCulture.DateTimeFormat)
+        ' Each calendar keeps its shown year and month: the formatted strings convert implicitly
+        ' to Integer.
+        _dayIndex = Now.ToString("MM", _gregorianCulture.DateTimeFormat)
         ' _dayOffset shifts only the Hijri values. The Gregorian and Persian values always use the
         ' unshifted Now.
-        _hijriMonth = Now.AddDays(_dayOffset).ToString("yyyyMMdd", _hijriCulture.DateTimeFormat)
+        _hijriMonth = Now.AddDays(_dayOffset).ToString("MM", _hijriCulture.DateTimeFormat)
         _columnCount = _persianCalendar.GetMonth(Now)
-        _gregorianMonth = Now.ToString("yyyyMM", _gregorianCulture.DateTimeFormat)
-        _firstDayOfWeek = Now.AddDays(_dayOffset).ToString("yyyyMM", _hijriCulture.DateTimeFormat)
+        _gregorianMonth = Now.ToString("yyyy", _gregorianCulture.DateTimeFormat)
+        _firstDayOfWeek = Now.AddDays(_dayOffset).ToString("yyyy", _hijriCulture.DateTimeFormat)
         _jalaliYear = _persianCalendar.GetYear(Now)
-        ' Each style passes its own pair: Gregorian and Hijri pass a yyyyMM and a yyyyMMdd value,
-        ' Jalali passes the year and then the month. Any other CalenderType leaves the view as it
-        ' was.
+        ' Each style passes its own year and then month. Any other CalenderType leaves the view as
+        ' it was.
         Select Case CalenderType
             Case CalendarStyle.Gregorian
                 RefreshCalendar(_gregorianMonth, _dayIndex)

@@ -158,11 +158,11 @@ Partial Public Class MonthViewCAL
     End Function
 
     ''' <summary>
-    ''' Runs both tick handlers once when the host loads, in this order.
+    ''' Marks today on the day cells and sets the arrow images once when the host loads, in this order.
     ''' </summary>
-    Private Sub OnHostLoad(ByVal sender As Object, ByVal e As System.EventArgs)
-        tmrResize_Tick()
-        btmRS_Tick()
+    Private Sub OnHostLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        UpdateToday()
+        ApplyNavigationIcons(Me, EventArgs.Empty)
     End Sub
 
     ''' <summary>
@@ -200,16 +200,16 @@ Partial Public Class MonthViewCAL
     Public Enum HijriMonth As Integer
         المحرّم = 1
         صفر = 2
-        RabiAlAwwal = 3
-        RabiAlThani = 4
-        JumadaAlAwwal = 5
-        JumadaAlThani = 6
+        ربيع_الأوّل = 3
+        ربيع_الثاني = 4
+        جمادى_الأولى = 5
+        جمادى_الآخرة = 6
         رجب = 7
         شعبان = 8
         رمضان = 9
         شوّال = 10
-        DhuAlQadah = 11
-        DhuAlHijjah = 12
+        ذو_القعدة = 11
+        ذو_الحجة = 12
     End Enum
 
     ''' <summary>
@@ -285,7 +285,7 @@ Partial Public Class MonthViewCAL
         شنبه = 1
         یکشنبه = 2
         دوشنبه = 3
-        Seshanbe = 4
+        سه‌شنبه = 4
         چهارشنبه = 5
         پنجشنبه = 6
         جمعه = 7
