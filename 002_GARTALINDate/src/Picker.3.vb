@@ -7,7 +7,7 @@ Partial Public Class Picker
     ''' Mirrors the navigation arrows for the new layout direction, then redraws the current month
     ''' so its day marks match the redrawn cells.
     ''' </summary>
-    Private Sub Picker_RightToLeftChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Picker_RightToLeftChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.RightToLeftChanged
 
         ' At design time nothing is swapped or redrawn, so the designer's icons and layout stay as
         ' set.
@@ -43,18 +43,18 @@ Partial Public Class Picker
                 UpdateMonthView(_jalaliYear, _jalaliMonth)
             End If
 
-            ' The day grid is 6 rows × 7 columns, so cells DD1 to DD42 must all exist in tblDays.
+            ' The day grid is 6 rows × 7 columns, so cells Day1 to Day42 must all exist in tblDays.
             For i = 1 To 42
-                With CType(tblDays.Controls.Item("DD" & i), CButton)
+                With CType(tblDays.Controls.Item("Day" & i), CButton)
 
                     ' Leaves a 2-pixel margin on each side, so a 30×30 cell gets a 26×26 mark.
                     .ImageSize = New Size(.Width - 4, .Height - 4)
 
                     ' Tags are compared as text. If the selected day is also today, it gets the
                     ' selected mark.
-                    If tblDays.Controls.Item("DD" & i).Tag = SelectedDate Then
+                    If tblDays.Controls.Item("Day" & i).Tag = SelectedDate Then
                         .Image = My.Resources.AppResources.TodaysR
-                    ElseIf tblDays.Controls.Item("DD" & i).Tag = DToday.Tag Then
+                    ElseIf tblDays.Controls.Item("Day" & i).Tag = DToday.Tag Then
                         .Image = My.Resources.AppResources.TodaysS
                     Else
                         ' Clears marks left over from the previously shown month.

@@ -6,23 +6,23 @@ Partial Public Class Picker
     Public Event DayClick As DayClickEventHandler
 
     ''' <summary>
-    ''' Handles the 42 day cells. e is the clicked button and its Text is read late-bound. Each
-    ''' cell's text must be a full date string in the active calendar.
+    ''' Handles the 42 day cells. e is the clicked button and its Tag is read late-bound. Each
+    ''' cell's Tag holds its full date in the active calendar, as FillDayCells writes it.
     ''' </summary>
     Private Sub ConfirmSelection(ByVal e As System.Object, ByVal s As System.EventArgs) Handles DM1.Click, DM2.Click, DM3.Click, DM4.Click, DM5.Click, DM6.Click, DM7.Click, DM8.Click, DM9.Click, DM10.Click, DM11.Click, DM12.Click, DM13.Click, DM14.Click, DM15.Click, DM16.Click, DM17.Click, DM18.Click, DM19.Click, DM20.Click, DM21.Click, DM22.Click, DM23.Click, DM24.Click, DM25.Click, DM26.Click, DM27.Click, DM28.Click, DM29.Click, DM30.Click, DM31.Click, DM32.Click, DM33.Click, DM34.Click, DM35.Click, DM36.Click, DM37.Click, DM38.Click, DM39.Click, DM40.Click, DM41.Click, DM42.Click
         '0.1pro: set selected day
-        Dim D As String = e.Text
+        Dim D As String = e.Tag
         _dateFormat = D
         Dim DD As Date
         Dim P As Popup
         If CalenderType = CalendarStyle.Gregorian Then
-            DD = Date.ParseExact(e.Text, "yyyy/M/d", _gregorianCulture)
+            DD = Date.ParseExact(D, "yyyy/M/d", _gregorianCulture)
         ElseIf CalenderType = CalendarStyle.Hijri Then
             _hijriCulture = New System.Globalization.CultureInfo("ar-SA")
             ' The ar-SA culture parses year, month and day in its own default calendar and returns
             ' the matching Gregorian DateTime. Cell text not in "yyyy/M/d" form throws
             ' FormatException.
-            DD = Date.ParseExact(e.Text, "yyyy/M/d", _hijriCulture)
+            DD = Date.ParseExact(D, "yyyy/M/d", _hijriCulture)
 
             ' Shifts the parsed Hijri date back by _dayIndex days, so a _dayIndex of 1 yields the
             ' Gregorian day before the one parsed. The Gregorian and Persian branches apply no
@@ -38,6 +38,7 @@ Partial Public Class Picker
         _displayedDate = DD
         ' Parent must be the hosting Popup. _displayedDate is set first, so GregDate already holds
         ' the choice once the popup closes.
+        RaiseEvent DayClick(e, s)
         P = Parent
         P.Close()
 

@@ -218,7 +218,7 @@ Partial Public Class Picker
                 ' month and day to two digits.
                 Me.tblDays.Controls("Day" & CStr(i)).Text = CStr(PrevMonthDays - NumberOfEmptyControls + i)
                 Me.tblDays.Controls("Day" & CStr(i)).Tag = PrevMonthSplited(0) & "/" & Format(CInt(PrevMonthSplited(1)), "00") & "/" & Format(PrevMonthDays - NumberOfEmptyControls + i, "00")
-                Me.tblDays.Controls("Day" & CStr(i)).ForeColor = _prevMonthDaysColor
+                Me.tblDays.Controls("Day" & CStr(i)).ForeColor = _lastMonthDayColor
                 Me.tblDays.Controls("Day" & CStr(i)).Font = _prevMonthDaysFont
                 CType(Me.tblDays.Controls("Day" & CStr(i)), CButton).TextAlign = _titleAlignment
             Next
@@ -235,7 +235,7 @@ Partial Public Class Picker
             ' ends at Day28 or later, so that every blank there trails it.
             Dim NumberOfEmptyControls As Integer = 0
 
-            Dim Year_Month_NextMonth As String() = AddMonthsToYearMonth(YearInt, MonthInt, 2).Split("/"c)
+            Dim Year_Month_NextMonth As String() = AddMonthsToYearMonth(YearInt, MonthInt, 1).Split("/"c)
 
             Dim DaysOfNextMounth As Integer = 0
             If CalenderType = CalendarStyle.Gregorian Then
@@ -315,13 +315,13 @@ Partial Public Class Picker
         End If
 
         ' Fonts
-        Me.DayCell1.Font = _daysFont
-        Me.DayCell2.Font = _daysFont
-        Me.DayCell3.Font = _daysFont
-        Me.DayCell4.Font = _daysFont
-        Me.DayCell5.Font = _daysFont
-        Me.DayCell6.Font = _daysFont
-        Me.DayCell7.Font = _daysFont
+        Me.DM1.Font = _daysFont
+        Me.DM2.Font = _daysFont
+        Me.DM3.Font = _daysFont
+        Me.DM4.Font = _daysFont
+        Me.DM5.Font = _daysFont
+        Me.DM6.Font = _daysFont
+        Me.DM7.Font = _daysFont
 
         ' Set Today
         UpdateTodayImages()

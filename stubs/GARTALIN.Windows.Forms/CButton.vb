@@ -1,5 +1,6 @@
 ' Stand-in for GARTALIN.Windows.Forms.CButton (the maker's control library cannot be had): a button
-' that draws its fill colour, border, image and text, and raises ClickButtonArea on each click.
+' that draws its fill colour, border, its image centred behind the text, and the text, and raises
+' ClickButtonArea on each click.
 Namespace GARTALIN.Windows.Forms
 
     Public Class CButton
@@ -68,11 +69,10 @@ Namespace GARTALIN.Windows.Forms
                 e.Graphics.FillRectangle(fill, area)
                 e.Graphics.DrawRectangle(border, area)
             End Using
-            Dim textArea As New Rectangle(TextMargin.Left, TextMargin.Top, Width - TextMargin.Horizontal, Height - TextMargin.Vertical)
             If Image IsNot Nothing Then
-                e.Graphics.DrawImage(Image, New Rectangle(textArea.Left, (Height - ImageSize.Height) \ 2, ImageSize.Width, ImageSize.Height))
-                textArea.X += ImageSize.Width : textArea.Width -= ImageSize.Width
+                e.Graphics.DrawImage(Image, New Rectangle((Width - ImageSize.Width) \ 2, (Height - ImageSize.Height) \ 2, ImageSize.Width, ImageSize.Height))
             End If
+            Dim textArea As New Rectangle(TextMargin.Left, TextMargin.Top, Width - TextMargin.Horizontal, Height - TextMargin.Vertical)
             Dim flags As TextFormatFlags = TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.WordBreak
             If Not UseMnemonic Then flags = flags Or TextFormatFlags.NoPrefix
             TextRenderer.DrawText(e.Graphics, Text, Font, textArea, If(Enabled, ForeColor, SystemColors.GrayText), flags)
