@@ -14,8 +14,8 @@ Partial Public Class MonthViewCAL
         _cachedDayOffset = 1
         If CalendarViewMode = ViewMode.Month Then
             If CalenderType = CalendarStyle.Gregorian Then
-                ' NextMonth moves the year and month fields and returns them as a slash-separated string. Its first two fields go to
-                ' RefreshCalendar in the same order.
+                ' NextMonth moves the year and month fields and returns them slash-separated. Its
+                ' first two fields go to RefreshCalendar in the same order.
                 Dim parts = NextMonth(_gregorianMonth, _dayIndex, _cachedDayOffset).Split("/")
                 RefreshCalendar(parts(0), parts(1))
             ElseIf CalenderType = CalendarStyle.Hijri Then

@@ -341,8 +341,9 @@ Partial Public Class MonthViewCAL
 
         ElseIf CalenderType = CalendarStyle.Hijri Then
 
-            Dim hc = New HijriCalendar
-            ' Year, month and day here are read as Hijri values through hc.
+            Dim hc = _hijriCulture.Calendar
+            ' Year, month and day here are read as Hijri values through hc, the calendar that the
+            ' cells' month lengths and dates come from.
             Dim d1 As New DateTime(pYear, pMonth, 1, hc)
             ' Subtracting the correction moves the weekday of the first day back. With an offset
             ' of 1, a month starting on Monday is drawn from Sunday. No culture is passed, so the

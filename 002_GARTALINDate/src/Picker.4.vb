@@ -36,9 +36,9 @@ Partial Public Class Picker
 
         End If
         _displayedDate = DD
+        RaiseEvent DayClick(e, s)
         ' Parent must be the hosting Popup. _displayedDate is set first, so GregDate already holds
         ' the choice once the popup closes.
-        RaiseEvent DayClick(e, s)
         P = Parent
         P.Close()
 

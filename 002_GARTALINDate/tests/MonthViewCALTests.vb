@@ -160,6 +160,7 @@ Public Class MonthViewCALTests
         view.HijriCorrection = 2
         Assert.Equal(Hijri.Dates.HDateNow(2), view.DToday.Tag)
         Assert.True(Cell(CellOf(Hijri.Dates.HDateNow(2))).Font.Bold)
+        Assert.Equal(WeekdayNumber(Date.Today), (CellOf(Hijri.Dates.HDateNow(2)) - 1) Mod 7 + 1)
     End Sub
 
     <Fact>
