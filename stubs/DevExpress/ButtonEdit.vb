@@ -16,7 +16,7 @@ Namespace DevExpress.XtraEditors
 
         Private Sub AddButton(ByVal button As Controls.EditorButton)
             Dim shown As New Button With {.Dock = DockStyle.Right, .Width = 22, .Text = "...", .Cursor = Cursors.Default}
-            AddHandler shown.Click, Sub() RaiseEvent ButtonClick(Me, New Controls.ButtonPressedEventArgs(button))
+            AddHandler shown.Click, Sub() RaiseEvent ButtonClick(Me, New Controls.ButtonPressedEventArgs())
             Me.Controls.Add(shown)
         End Sub
 
@@ -31,12 +31,6 @@ Namespace DevExpress.XtraEditors.Controls
 
     Public Class ButtonPressedEventArgs
         Inherits EventArgs
-
-        Public ReadOnly Property Button As EditorButton
-
-        Public Sub New(ByVal button As EditorButton)
-            Me.Button = button
-        End Sub
     End Class
 
     Public Class EditorButtonCollection

@@ -9,17 +9,10 @@ Namespace GARTALIN.Windows.Forms
         Public Enum eFillType
             Solid
             ColorFillSolid
-            GradientLinear
-            GradientPath
         End Enum
 
         Public Enum eShape
             Rectangle
-            Ellipse
-            TriangleUp
-            TriangleDown
-            TriangleLeft
-            TriangleRight
         End Enum
 
         Public Class CornersProperty

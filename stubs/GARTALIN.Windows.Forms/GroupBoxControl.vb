@@ -7,8 +7,6 @@ Namespace GARTALIN.Windows.Forms
 
         Public Enum CheckMode
             None
-            CheckBox
-            RadioButton
         End Enum
 
         Public Property BorderColor As Color = Color.Black

@@ -7,7 +7,6 @@ Namespace GARTALIN.Windows.Forms.Controls
 
         Public Enum Direction
             Normal
-            Vertical
         End Enum
 
         Public Property AutoSized As Boolean
