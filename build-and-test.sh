@@ -4,6 +4,8 @@ set -eo pipefail
 cd "$(dirname "$0")"
 dotnet build Projects.sln
 shopt -s nullglob
+# The client's Windows authentication (gss-ntlmssp) takes its user from this file; the SQL Server stand-in checks none.
+export NTLM_USER_FILE="$PWD/stubs/SqlServer/ntlm-user.txt"
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 MONO_IOMAP=all timeout 1800 xvfb-run -a mono "$runner" */tests/bin/Debug/net48/*.Tests.exe */tests/bin/Debug/net48/*.Tests.dll | tee test-output.txt
 awk '/ Total: / && !/GRAND/ { gsub(/,/, ""); t += $3; e += $5; f += $7; s += $9 }

@@ -27,6 +27,7 @@ Public Class Form1Tests
 
     Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
     Private ReadOnly form As New Form1
+    Private server As Process
 
     Public Sub New()
         Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
@@ -36,6 +37,11 @@ Public Class Form1Tests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         form.Dispose()
+        If server IsNot Nothing Then
+            server.Kill()
+            server.WaitForExit()
+            SqlClient.SqlConnection.ClearAllPools()
+        End If
         Directory.Delete(folder, True)
     End Sub
 
@@ -57,6 +63,23 @@ Public Class Form1Tests
         Dim data(count - 1) As Byte
         Dim random As New Random(seed)
         random.NextBytes(data)
+        Return data
+    End Function
+
+    ''' <summary>
+    ''' Starts the SQL Server stand-in, as localhost\MZSERVER, on a data folder holding the network
+    ''' products' two databases, and returns that folder.
+    ''' </summary>
+    Private Function StartServer() As String
+        Dim data = Path.Combine(folder, "server")
+        Directory.CreateDirectory(data)
+        File.WriteAllBytes(Path.Combine(data, "MZ_CHEQUEPRINT_DB.mdf"), Bytes(120000, 3))
+        File.WriteAllBytes(Path.Combine(data, "MZ_MPOS_DB.mdf"), Bytes(90000, 4))
+        Dim program = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SqlServer.exe")
+        server = Diagnostics.Process.Start(New ProcessStartInfo("mono", """" & program & """ """ & data & """ 0") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        server.StandardOutput.ReadLine()
+        form.cbServerNames.Text = "localhost\MZSERVER"
+        form.cbServerNames1.Text = "localhost\MZSERVER"
         Return data
     End Function
 
@@ -215,6 +238,51 @@ Public Class Form1Tests
         shown = Click(form.CButton5, bakFile)
         Assert.Equal(2, shown.Count)
         Assert.NotEqual("DataBase restores successfully.", shown(1))
+    End Sub
+
+    <Fact>
+    Public Sub NetworkBackup_CopiesTheDatabaseToTheChosenFile()
+        Dim data = StartServer()
+        Choose(NetworkProduct, Backup)
+        Dim bakFile = Path.Combine(folder, "db.bak")
+        Click(form.txtbackTo.EventButton, bakFile)
+        Assert.Equal({"DataBase successfully backed up."}, Click(form.CButton4))
+        Assert.Equal(File.ReadAllBytes(Path.Combine(data, "MZ_CHEQUEPRINT_DB.mdf")), File.ReadAllBytes(bakFile))
+    End Sub
+
+    <Fact>
+    Public Sub NetworkRestore_CopiesTheBackupOverTheDatabaseAndLeavesItOnline()
+        Dim data = StartServer()
+        Choose(2, Restore)
+        Dim bakFile = Path.Combine(folder, "db.bak")
+        File.WriteAllBytes(bakFile, Bytes(70000, 5))
+        Click(form.TextBoxControl2.EventButton, bakFile)
+        Assert.Equal("DataBase restores successfully.", Click(form.CButton5, bakFile).Last())
+        Assert.Equal(Bytes(70000, 5), File.ReadAllBytes(Path.Combine(data, "MZ_MPOS_DB.mdf")))
+        ' The server backs up only a database that is online.
+        Choose(2, Backup)
+        form.txtbackTo.Text = Path.Combine(folder, "again.bak")
+        Assert.Equal({"DataBase successfully backed up."}, Click(form.CButton4))
+    End Sub
+
+    <Fact>
+    Public Sub NetworkBackupAndRestore_OfADatabaseTheServerLacks_ShowItsMessage()
+        Dim data = StartServer()
+        Choose(NetworkProduct, Backup)
+        form.txtDataBaseName.Text = "MZ_MISSING_DB"
+        form.txtbackTo.Text = Path.Combine(folder, "db.bak")
+        Dim shown = Click(form.CButton4)
+        Assert.Single(shown)
+        Assert.Contains("MZ_MISSING_DB", shown(0))
+        Assert.False(File.Exists(form.txtbackTo.Text))
+        Choose(NetworkProduct, Restore)
+        form.TextBoxControl3.Text = "MZ_MISSING_DB"
+        form.TextBoxControl2.Text = Path.Combine(folder, "db.bak")
+        File.WriteAllBytes(form.TextBoxControl2.Text, {1})
+        shown = Click(form.CButton5, form.TextBoxControl2.Text)
+        Assert.Equal(2, shown.Count)
+        Assert.Contains("MZ_MISSING_DB", shown(1))
+        Assert.Equal(2, Directory.GetFiles(data).Length)
     End Sub
 
     <Fact>
