@@ -1,15 +1,14 @@
 ' Part of the SQL Server stand-in: the databases, one file <name>.mdf each in the data folder, and the
-' statements that the database tool runs on them. A name or path is a @parameter, a [quoted] name
-' or a plain word.
+' statements that the database tool runs on them. A name or path is a @parameter or a [quoted] name.
 Imports System.IO
 Imports System.Text.RegularExpressions
 
 Class Databases
 
-    Private Const Operand As String = "(\[(?:[^\]]|\]\])*\]|@\w+|\w+)"
-    Private Shared ReadOnly BackupStatement As New Regex("^\s*backup\s+database\s+" & Operand & "\s+to\s+disk\s*=\s*" & Operand & "\s*;?\s*$", RegexOptions.IgnoreCase)
-    Private Shared ReadOnly RestoreStatement As New Regex("^\s*restore\s+database\s+" & Operand & "\s+from\s+disk\s*=\s*" & Operand & "\s*;?\s*$", RegexOptions.IgnoreCase)
-    Private Shared ReadOnly AlterStatement As New Regex("^\s*alter\s+database\s+" & Operand & "\s+set\s+(offline|online)(\s+with\s+no_wait)?\s*;?\s*$", RegexOptions.IgnoreCase)
+    Private Const Operand As String = "(\[(?:[^\]]|\]\])*\]|@\w+)"
+    Private Shared ReadOnly BackupStatement As New Regex("^\s*backup\s+database\s+" & Operand & "\s+to\s+disk\s*=\s*" & Operand & "\s*$", RegexOptions.IgnoreCase)
+    Private Shared ReadOnly RestoreStatement As New Regex("^\s*restore\s+database\s+" & Operand & "\s+from\s+disk\s*=\s*" & Operand & "\s*$", RegexOptions.IgnoreCase)
+    Private Shared ReadOnly AlterStatement As New Regex("^\s*alter\s+database\s+" & Operand & "\s+set\s+(offline|online)(\s+with\s+no_wait)?\s*$", RegexOptions.IgnoreCase)
 
     Private ReadOnly folder As String
     Private ReadOnly offline As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
@@ -59,8 +58,7 @@ Class Databases
 
     Private Shared Function Value(ByVal operand As String, ByVal parameters As Dictionary(Of String, String)) As String
         If operand.StartsWith("@") Then Return parameters(operand)
-        If operand.StartsWith("[") Then Return operand.Substring(1, operand.Length - 2).Replace("]]", "]")
-        Return operand
+        Return operand.Substring(1, operand.Length - 2).Replace("]]", "]")
     End Function
 
 End Class

@@ -101,14 +101,14 @@ Class Session
     Private Function ExecuteRpc(ByVal message As Byte()) As Byte()
         Dim r As New BinaryReader(New MemoryStream(message))
         r.ReadBytes(r.ReadInt32() - 4)
-        If r.ReadUInt16() <> &HFFFF OrElse r.ReadUInt16() <> 10 Then Return Failure(2812, "Only sp_executesql is served.")
-        r.ReadUInt16()
+        ' 0xFFFF, procedure id 10 (sp_executesql), option flags.
+        r.ReadBytes(6)
         Dim values As New List(Of String)
         Dim parameters As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
         While r.BaseStream.Position < r.BaseStream.Length
             Dim name = Encoding.Unicode.GetString(r.ReadBytes(r.ReadByte() * 2))
-            r.ReadByte()
-            If r.ReadByte() <> &HE7 Then Return Failure(206, "Only NVARCHAR parameters are served.")
+            ' Status, then type NVARCHAR.
+            r.ReadBytes(2)
             Dim maxLength = r.ReadUInt16()
             r.ReadBytes(5)
             Dim value As New MemoryStream
