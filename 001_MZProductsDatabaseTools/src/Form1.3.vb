@@ -33,7 +33,11 @@ Partial Public Class Form1
 
                                 If c(j).EndsWith("Data.db") Then
 
-                                    mduCodes.Copy(c(j), txtTo.Text, ProgressBar1)
+                                    Try
+                                        mduCodes.Copy(c(j), txtTo.Text, ProgressBar1)
+                                    Catch ex As Exception
+                                        ShowMessage(Me, ex.Message)
+                                    End Try
                                     ' Only one data file is ever copied per click.
                                     Return
                                 End If
@@ -194,10 +198,13 @@ Partial Public Class Form1
 
                                 If c(j).EndsWith("Data.db") Then
 
-                                        ' There is no Try here, so a failed copy raises out of the
-                                        ' click handler.
+                                    Try
                                         mduCodes.Copy(txtbPath.Text, c(j), ProgressBar2)
 
+                                    Catch ex As Exception
+                                        MessageBox.Show(ex.Message)
+                                        Continue For
+                                    End Try
 
                                     Exit Select
 
@@ -227,7 +234,13 @@ Partial Public Class Form1
 
                                 If c(j).EndsWith("Data.db") Then
 
-                                    mduCodes.Copy(txtbPath.Text, c(j), ProgressBar2)
+                                    Try
+                                        mduCodes.Copy(txtbPath.Text, c(j), ProgressBar2)
+
+                                    Catch ex As Exception
+                                        MessageBox.Show(ex.Message)
+                                        Continue For
+                                    End Try
 
                                     Exit Select
 
@@ -331,14 +344,15 @@ Partial Public Class Form1
 
                 ' This uses Windows authentication against master, because BACKUP runs at server
                 ' level and does not need a connection to the target database.
-                Dim Connection As New SqlConnection("Data Source=" + Me.cbServerNames.Text + ";Database=Master;integrated security=SSPI;")
-                Connection.Open()
-                ' The backup file is written by the SQL Server service to a path on the server
-                ' machine, not the local one.
-                Dim SqlCommand As New SqlCommand("backup database @DatabaseName to disk=@BackupPath", Connection)
-                SqlCommand.Parameters.AddWithValue("@DatabaseName", Me.txtDataBaseName.Text)
-                SqlCommand.Parameters.AddWithValue("@BackupPath", Me.txtbackTo.Text)
-                SqlCommand.ExecuteNonQuery()
+                Using Connection As New SqlConnection("Data Source=" + Me.cbServerNames.Text + ";Database=Master;integrated security=SSPI;")
+                    Connection.Open()
+                    ' The backup file is written by the SQL Server service to a path on the server
+                    ' machine, not the local one.
+                    Dim SqlCommand As New SqlCommand("backup database @DatabaseName to disk=@BackupPath", Connection)
+                    SqlCommand.Parameters.AddWithValue("@DatabaseName", Me.txtDataBaseName.Text)
+                    SqlCommand.Parameters.AddWithValue("@BackupPath", Me.txtbackTo.Text)
+                    SqlCommand.ExecuteNonQuery()
+                End Using
                 ShowMessage(Me, "DataBase successfully backed up.", "Backup Finished")
             Catch ex As Exception
                 MsgBox(ex.Message)
@@ -376,30 +390,34 @@ Partial Public Class Form1
             If [of].ShowDialog = Windows.Forms.DialogResult.OK Then
 
                 Dim server As String = Me.cbServerNames1.Text
-                Dim Connection As New SqlConnection("Data Source=" & server & ";Database=Master;integrated security=SSPI;")
-                Connection.Open()
+                Using Connection As New SqlConnection("Data Source=" & server & ";Database=Master;integrated security=SSPI;")
+                    Connection.Open()
 
 
-                ' ALTER DATABASE cannot take the name as a parameter, so it is bracket-quoted with
-                ' every ] doubled: a]b becomes [a]]b]. Taking it offline first means open
-                ' connections cannot block the restore. NO_WAIT makes the statement fail at once
-                ' rather than wait for them.
-                Dim SqlCommand5 As New SqlCommand("ALTER DATABASE [" + TextBoxControl3.Text.Replace("]", "]]") + "] SET Offline WITH NO_WAIT", Connection)
-                SqlCommand5.ExecuteNonQuery()
+                    ' ALTER DATABASE cannot take the name as a parameter, so it is bracket-quoted with
+                    ' every ] doubled: a]b becomes [a]]b]. Taking it offline first means open
+                    ' connections cannot block the restore. NO_WAIT makes the statement fail at once
+                    ' rather than wait for them.
+                    Dim SqlCommand5 As New SqlCommand("ALTER DATABASE [" + TextBoxControl3.Text.Replace("]", "]]") + "] SET Offline WITH NO_WAIT", Connection)
+                    SqlCommand5.ExecuteNonQuery()
 
 
-                ' RESTORE, like BACKUP, accepts variables for the database name and the disk path.
-                ' The path is resolved on the server machine, not on this one.
-                Dim SqlCommand As New SqlCommand("restore database @DatabaseName from disk=@BackupPath", Connection)
-                SqlCommand.Parameters.AddWithValue("@DatabaseName", TextBoxControl3.Text)
-                SqlCommand.Parameters.AddWithValue("@BackupPath", TextBoxControl2.Text)
-                SqlCommand.ExecuteNonQuery()
+                    Try
+                        ' RESTORE, like BACKUP, accepts variables for the database name and the disk
+                        ' path. The file picked in the dialog is restored; its path is resolved on the
+                        ' server machine, not on this one.
+                        Dim SqlCommand As New SqlCommand("restore database @DatabaseName from disk=@BackupPath", Connection)
+                        SqlCommand.Parameters.AddWithValue("@DatabaseName", TextBoxControl3.Text)
+                        SqlCommand.Parameters.AddWithValue("@BackupPath", [of].FileName)
+                        SqlCommand.ExecuteNonQuery()
 
 
-                ' This is reached only if the restore succeeded. If the restore throws, the
-                ' database stays offline until it is brought online by other means.
-                Dim SqlCommand1 As New SqlCommand("ALTER DATABASE [" + TextBoxControl3.Text.Replace("]", "]]") + "] SET Online", Connection)
-                SqlCommand1.ExecuteNonQuery()
+                    Finally
+                        ' The database is brought back online whether or not the restore succeeded.
+                        Dim SqlCommand1 As New SqlCommand("ALTER DATABASE [" + TextBoxControl3.Text.Replace("]", "]]") + "] SET Online", Connection)
+                        SqlCommand1.ExecuteNonQuery()
+                    End Try
+                End Using
 
 
                 ShowMessage(Me, "DataBase restores successfully.", "Restore Finished")

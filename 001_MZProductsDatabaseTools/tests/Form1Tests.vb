@@ -191,6 +191,26 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub LocalBackupAndRestore_WhenTheCopyFails_ShowTheError()
+        Choose(LocalProduct, Backup)
+        form.txtFrom.Text = MakeProduct(True, True)
+        form.txtTo.Text = Path.Combine(folder, "missing", "backup.mbak")
+        Dim shown = Click(form.btnBackUpLocal)
+        Assert.Single(shown)
+        Assert.Contains("backup.mbak", shown(0))
+        ' The third product's restore looks for its own executable.
+        Choose(2, Restore)
+        form.TabControl1.SelectedIndex = 2
+        File.WriteAllBytes(Path.Combine(form.txtFrom.Text, "GARTALIN Cheque Print Ultimate.exe"), {1})
+        form.txtpPath.Text = form.txtFrom.Text
+        form.txtbPath.Text = Path.Combine(folder, "missing.mbak")
+        shown = Click(form.CButton1)
+        Assert.Equal(2, shown.Count)
+        Assert.Contains("missing.mbak", shown(0))
+        Assert.Equal("Database file was not found.", shown(1))
+    End Sub
+
+    <Fact>
     Public Sub BrowseButtons_PutTheChoiceInTheirFields()
         Dim chosen = Path.Combine(folder, "chosen.mbak")
         File.WriteAllBytes(chosen, {1})
@@ -256,10 +276,28 @@ Public Class Form1Tests
         Choose(2, Restore)
         Dim bakFile = Path.Combine(folder, "db.bak")
         File.WriteAllBytes(bakFile, Bytes(70000, 5))
-        Click(form.TextBoxControl2.EventButton, bakFile)
+        ' The file picked in the restore dialog is restored, not another one in the text box.
+        form.TextBoxControl2.Text = Path.Combine(folder, "other.bak")
+        File.WriteAllBytes(form.TextBoxControl2.Text, Bytes(60000, 6))
         Assert.Equal("DataBase restores successfully.", Click(form.CButton5, bakFile).Last())
         Assert.Equal(Bytes(70000, 5), File.ReadAllBytes(Path.Combine(data, "MZ_MPOS_DB.mdf")))
         ' The server backs up only a database that is online.
+        Choose(2, Backup)
+        form.txtbackTo.Text = Path.Combine(folder, "again.bak")
+        Assert.Equal({"DataBase successfully backed up."}, Click(form.CButton4))
+    End Sub
+
+    <Fact>
+    Public Sub NetworkRestore_OfAMalformedBackup_ShowsTheErrorAndBringsTheDatabaseOnlineAgain()
+        Dim data = StartServer()
+        Choose(2, Restore)
+        Dim database = File.ReadAllBytes(Path.Combine(data, "MZ_MPOS_DB.mdf"))
+        Dim bakFile = Path.Combine(folder, "empty.bak")
+        File.WriteAllBytes(bakFile, {})
+        Dim shown = Click(form.CButton5, bakFile)
+        Assert.Equal(2, shown.Count)
+        Assert.Contains("incorrectly formed", shown(1))
+        Assert.Equal(database, File.ReadAllBytes(Path.Combine(data, "MZ_MPOS_DB.mdf")))
         Choose(2, Backup)
         form.txtbackTo.Text = Path.Combine(folder, "again.bak")
         Assert.Equal({"DataBase successfully backed up."}, Click(form.CButton4))

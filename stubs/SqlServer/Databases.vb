@@ -18,8 +18,8 @@ Class Databases
     End Sub
 
     ''' <summary>
-    ''' BACKUP copies an online database's file to the disk path, RESTORE copies an existing backup file
-    ''' over the database's file, ALTER DATABASE takes a database offline or brings it online.
+    ''' BACKUP copies an online database's file to the disk path, RESTORE copies an existing, non-empty
+    ''' backup file over the database's file, ALTER DATABASE takes a database offline or brings it online.
     ''' </summary>
     Public Sub Run(ByVal statement As String, ByVal parameters As Dictionary(Of String, String))
         SyncLock offline
@@ -36,6 +36,7 @@ Class Databases
                 Dim database = DatabaseFile(Value(m.Groups(1).Value, parameters))
                 Dim disk = Value(m.Groups(2).Value, parameters)
                 If Not File.Exists(disk) Then Throw New ServerError(3201, "Cannot open backup device '" & disk & "': the file does not exist.")
+                If New FileInfo(disk).Length = 0 Then Throw New ServerError(3241, "The media family on device '" & disk & "' is incorrectly formed.")
                 File.Copy(disk, database, True)
                 Return
             End If
