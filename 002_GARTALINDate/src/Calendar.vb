@@ -186,7 +186,7 @@ Public Class Calendar
             Dim co As DateTime = DateTime.Parse(Resources2.ResourceStrings.GetString(620), New CultureInfo(Resources2.ResourceStrings.GetString(578)))
             Year = Shamsi2Day([Date])
             co = DateAdd(DateInterval.Day, Year, co)
-            Return de.ToString(Resources2.ResourceStrings.GetString(168))
+            Return co.ToString(Resources2.ResourceStrings.GetString(168), GregorianCultureInfo.DateTimeFormat)
         Catch ex As Exception
             Return ""
         End Try

@@ -388,11 +388,11 @@ Partial Public Class MonthViewCAL
 
         ElseIf CalenderType = CalendarStyle.Hijri Then
 
-            DMonth.Text = hMonth.ToString & " " & pYear & "/" & Format(pMonth, "00") & " میلادی"
+            DMonth.Text = hMonth.ToString & " " & pYear & "/" & Format(pMonth, "00") & " هجری قمری"
             DMonth.RightToLeft = System.Windows.Forms.RightToLeft.Yes
 
         Else
-            DMonth.Text = jMonth.ToString & " " & pYear & "/" & Format(pMonth, "00") & " میلادی"
+            DMonth.Text = jMonth.ToString & " " & pYear & "/" & Format(pMonth, "00") & " هجری شمسی"
             DMonth.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         End If
 

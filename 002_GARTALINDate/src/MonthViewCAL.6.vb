@@ -140,6 +140,7 @@ Partial Public Class MonthViewCAL
                 HijriButton.Text = SelectedDay.ToString("ddd", _hijriCulture.DateTimeFormat) & SelectedDay.AddDays(_dayOffset).ToString("dd", _hijriCulture.DateTimeFormat) & [Environment].NewLine & SelectedDay.AddDays(_dayOffset).ToString("yyyyMMdd", _hijriCulture.DateTimeFormat) & [Environment].NewLine
                 btnJalali.Text = ShamsiWeekDay(Fars) & " " & ShamsiDay(Fars) & " " & ShamsiMonthName(Fars) & " " & ShamsiYear(Fars) & [Environment].NewLine & Fars & [Environment].NewLine
             Case (CalendarStyle.Hijri)
+                qDate = SelectedDay
                 HijriButton.Visible = False
                 btnGreg.Visible = True
                 btnJalali.Visible = True
@@ -243,6 +244,11 @@ Partial Public Class MonthViewCAL
         If MonthName = GetString(ResS.MAY) Or MonthName = "May" Then Return 5
         If MonthName = GetString(ResS.JUN) Or MonthName = "June" Then Return 6
         If MonthName = GetString(ResS.JUL) Or MonthName = "July" Then Return 7
+        If MonthName = GetString(ResS.AUG) Or MonthName = "August" Then Return 8
+        If MonthName = GetString(ResS.SEP) Or MonthName = "September" Then Return 9
+        If MonthName = GetString(ResS.OCT) Or MonthName = "October" Then Return 10
+        If MonthName = GetString(ResS.NOV) Or MonthName = "November" Then Return 11
+        If MonthName = GetString(ResS.DEC) Or MonthName = "December" Then Return 12
     End Function
 
     ''' <summary>
@@ -317,9 +323,9 @@ Partial Public Class MonthViewCAL
                 NumYear = MyYear - 1
             Else
                 ' For example, MyMonth 3 and AMonth -5 give a sum of -2, so month 12 - 2 = 10, and
-                ' Floor(-2 / 12) = -1 gives MyYear - 1.
+                ' Floor((-2 - 1) / 12) = -1 gives MyYear - 1. A sum of -12 gives month 12 of MyYear - 2.
                 NumMonth = 12 - (Math.Abs(MyMonth + AMonth) Mod 12)
-                NumYear = MyYear + Math.Floor((AMonth + MyMonth) / 12)
+                NumYear = MyYear + Math.Floor((AMonth + MyMonth - 1) / 12)
             End If
         Else
             NumMonth = MyMonth + AMonth

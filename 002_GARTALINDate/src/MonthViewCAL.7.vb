@@ -68,7 +68,9 @@ Partial Public Class MonthViewCAL
             Dim mydate As String = e.Year & "/" & Format(e.Month, "00") & "/" & Format(e.Day, "00")
             Dim gCal As New System.Globalization.GregorianCalendar
 
-            Dim FaDate As String = e.Year & "/" & Format(e.Month, "00") & "/" & Format(e.Day, "00")
+            Dim FaDate As String = _persianCalendar.GetYear(e) & "/" & _
+                                   Format(_persianCalendar.GetMonth(e), "00") & "/" & _
+                                   Format(_persianCalendar.GetDayOfMonth(e), "00")
             Dim MiDateTime As DateTime = SunCalendar.SunCalendar.Shamsi2Miladi(FaDate)
 
             ' The Persian calendar gives the year, month and day of e. The SunCalendar helpers
@@ -141,7 +143,9 @@ Partial Public Class MonthViewCAL
 
             Dim gCal As New System.Globalization.GregorianCalendar
 
-            Dim FaDate As String = e.Year & "/" & Format(e.Month, "00") & "/" & Format(e.Day, "00")
+            Dim FaDate As String = _persianCalendar.GetYear(e) & "/" & _
+                                   Format(_persianCalendar.GetMonth(e), "00") & "/" & _
+                                   Format(_persianCalendar.GetDayOfMonth(e), "00")
 
             Dim MiDateTime As DateTime = SunCalendar.SunCalendar.Shamsi2Miladi(FaDate)
 

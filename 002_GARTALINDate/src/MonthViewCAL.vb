@@ -64,6 +64,11 @@ Partial Class MonthViewCAL
         MAY = 5
         JUN = 6
         JUL = 7
+        AUG = 8
+        SEP = 9
+        OCT = 10
+        NOV = 11
+        DEC = 12
     End Enum
 
     ''' <summary>The month's name in the current UI culture.</summary>

@@ -314,6 +314,8 @@ Partial Public Class Picker
         ' grid back into view.
         _cellIndex = 0
         _viewMode = ViewMode.Month
+        Me.CellButton1.ForeColor = Drawing.Color.Black
+        Me.CellButton12.ForeColor = Drawing.Color.Black
         RefreshDates()
         Me.tblViewer.ColumnStyles(1).Width = 100
         Me.tblViewer.ColumnStyles(2).Width = 0

@@ -156,6 +156,7 @@ Public Class MonthViewCALTests
         Dim today = Hijri.Dates.HDateNow(0)
         Dim month = CInt(today.Substring(5, 2))
         Assert.StartsWith(CType(month, MonthViewCAL.HijriMonth).ToString() & " " & today.Substring(0, 7), view.DMonth.Text)
+        Assert.EndsWith(" هجری قمری", view.DMonth.Text)
         Assert.True(Cell(CellOf(today)).Font.Bold)
         view.HijriCorrection = 2
         Assert.Equal(Hijri.Dates.HDateNow(2), view.DToday.Tag)

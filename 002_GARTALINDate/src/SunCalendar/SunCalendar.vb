@@ -88,7 +88,7 @@ Namespace SunCalendar
                         Return False
                     End If
                 ElseIf Val(p_m_month) = 12 Then
-                    For yearIndex = 1201 To Val(p_y_year) Step 4
+                    For yearIndex = 1331 To Val(p_y_year) Step 4
                         If yearIndex = p_y_year Then
                             isLeap = True
                         Else
@@ -462,19 +462,19 @@ Namespace SunCalendar
                 ret = Val(ret)
                 Select Case ret
                     Case "1"
-                        ret = "Ø´Ù†Ø¨Ù‡"
+                        ret = "شنبه"
                     Case "2"
-                        ret = "ÛŒÚ©Ø´Ù†Ø¨Ù‡"
+                        ret = "یکشنبه"
                     Case "3"
-                        ret = "Ø¯ÙˆØ´Ù†Ø¨Ù‡"
+                        ret = "دوشنبه"
                     Case "4"
-                        ret = "Ø³Ù‡â€ŒØ´Ù†Ø¨Ù‡"
+                        ret = "سه‌شنبه"
                     Case "5"
-                        ret = "Ú†Ù‡Ø§Ø±Ø´Ù†Ø¨Ù‡"
+                        ret = "چهارشنبه"
                     Case "6"
-                        ret = "Ù¾Ù†Ø¬Ø´Ù†Ø¨Ù‡"
+                        ret = "پنجشنبه"
                     Case "7"
-                        ret = "Ø¬Ù…Ø¹Ù‡"
+                        ret = "جمعه"
 
                 End Select
 
@@ -491,8 +491,8 @@ Namespace SunCalendar
         ''' </summary>
         ''' <returns>Return current week day number.</returns>
         Public Function ShamsiCurrentWeekDay() As Integer
-            If CInt(Date.Now.DayOfWeek) + 1 < 8 Then
-                Return CInt(Date.Now.DayOfWeek) + 1
+            If CInt(Date.Now.DayOfWeek) + 2 < 8 Then
+                Return CInt(Date.Now.DayOfWeek) + 2
             End If
             Return 1
         End Function
@@ -564,19 +564,19 @@ Namespace SunCalendar
 
             Select Case ret
                 Case "1"
-                    ret = "Ø´Ù†Ø¨Ù‡"
+                    ret = "شنبه"
                 Case "2"
-                    ret = ""
+                    ret = "یکشنبه"
                 Case "3"
-                    ret = "Ø¯ÙˆØ´Ù†Ø¨Ù‡"
+                    ret = "دوشنبه"
                 Case "4"
-                    ret = "Ø³Ù‡â€ŒØ´Ù†Ø¨Ù‡"
+                    ret = "سه‌شنبه"
                 Case "5"
-                    ret = ""
+                    ret = "چهارشنبه"
                 Case "6"
-                    ret = "Ù¾Ù†Ø¬Ø´Ù†Ø¨Ù‡"
+                    ret = "پنجشنبه"
                 Case "7"
-                    ret = "Ø¬Ù…Ø¹Ù‡"
+                    ret = "جمعه"
             End Select
 
             Return ret
@@ -610,7 +610,7 @@ Namespace SunCalendar
             dayText = ""
             Miladi2Shamsi = ""
             If IsDate(mdate) Then
-                dayCount = DateDiff("d", "12/22/1932", mdate)
+                dayCount = DateDiff("d", "03/20/1952", mdate)
                 cycle = 4
                 While dayCount >= 365
                     dayCount = dayCount - 365
@@ -699,7 +699,7 @@ Namespace SunCalendar
             dayText = ""
             Miladi2ShamsiLong = ""
             If IsDate(mdate) Then
-                dayCount = DateDiff("d", "12/22/1932", mdate)
+                dayCount = DateDiff("d", "03/20/1952", mdate)
                 cycle = 4
                 While dayCount >= 365
                     dayCount = dayCount - 365
@@ -778,7 +778,7 @@ Namespace SunCalendar
         Public Function Shamsi2Miladi(shdate As String) As String
             Dim result As String = ""
             Dim days As Double
-            Dim baseDate As Date = Date.Parse("12/22/1932", New CultureInfo(""))
+            Dim baseDate As Date = Date.Parse("03/20/1952", New CultureInfo(""))
             If IsShamsiStyle(shdate) Then
                 days = Shamsi2Day(shdate)
                 result = DateAdd(DateInterval.Day, days, baseDate).ToString("")
@@ -793,7 +793,7 @@ Namespace SunCalendar
         Public Function Shamsi2MiladiD(shdate As String) As Date
             Dim result As Date = Date.MinValue
             Dim days As Double
-            Dim baseDate As Date = Date.Parse("12/22/1932", New CultureInfo(""))
+            Dim baseDate As Date = Date.Parse("03/20/1952", New CultureInfo(""))
             If IsShamsiStyle(shdate) Then
                 days = Shamsi2Day(shdate)
                 result = DateAdd(DateInterval.Day, days, baseDate)
@@ -1047,7 +1047,7 @@ Namespace SunCalendar
             Dim lastDays As Double
             Dim total As Double
 
-            shdate = ShamsiYear(shdate) + "/" + ShamsiMonth(shdate) + "/" + "01"
+            shdate = ShamsiYear(shdate) + "/" + ShamsiMonth(shdate) + "/" + ShamsiDay(shdate)
 
             If IsShamsiStyle(shdate) Then
 
@@ -1143,7 +1143,7 @@ Namespace SunCalendar
 
             monthText = ""
             dayText = ""
-            dayCount = DateDiff("d", "12/22/1932", Date.Now.ToString)
+            dayCount = DateDiff("d", "03/20/1952", Date.Now.ToString)
             cycle = 4
             While dayCount >= 365
                 dayCount = dayCount - 365
@@ -1277,6 +1277,9 @@ Namespace SunCalendar
         Public Function IsTime(InTime As String) As Boolean
             Dim isInvalid As Boolean
             If Not InTime.Split(":").Length = 2 Then
+                Return False
+            End If
+            If Not IsNumeric(TimeSplit(InTime, ShSplitTime.Hour)) Or Not IsNumeric(TimeSplit(InTime, ShSplitTime.Minute)) Then
                 Return False
             End If
 

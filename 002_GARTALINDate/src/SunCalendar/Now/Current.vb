@@ -233,10 +233,10 @@ Namespace SunCalendar.Now
             End If
         ElseIf Val(Month) = 12 Then
             Dim b As Boolean = False
-            ' Day 30 of month 12 is allowed only when the year is 1201 plus a multiple of four. b
-            ' keeps the result of the last comparison, which is against the last year reached by
-            ' stepping in fours. 1405 = 1201 + 204 allows day 30, and 1403 allows only 29.
-            For i As Integer = 1201 To CInt(Val(Year)) Step 4
+            ' Day 30 of month 12 is allowed only when the year is 1331 plus a multiple of four, as
+            ' IsKabiseh has it. b keeps the result of the last comparison, which is against the last
+            ' year reached by stepping in fours. 1403 = 1331 + 72 allows day 30, and 1405 allows only 29.
+            For i As Integer = 1331 To CInt(Val(Year)) Step 4
                 If i = CDbl(Year) Then
                     b = True
                 Else
@@ -598,19 +598,19 @@ Namespace SunCalendar.Now
             If _total Mod 7 - 1 = 0 Then Selected_Day_We = CStr(7)
             Selected_Day_We = CStr(Val(Selected_Day_We))
             Select Case Selected_Day_We
-                Case "7" '"شنبه"
+                Case "1" '"شنبه"
                     Selected_Day_We = Ngh.ShanbehSH
-                Case "1" '"یکشنبه"
+                Case "2" '"یکشنبه"
                     Selected_Day_We = Ngh.YekshanbehSH
-                Case "2" '"دوشنبه"
+                Case "3" '"دوشنبه"
                     Selected_Day_We = Ngh.DoshanbehSH
-                Case "3" '"سه شنبه"
+                Case "4" '"سه شنبه"
                     Selected_Day_We = Ngh.SehshanbehSH
-                Case "4" '"چهارشنبه"
+                Case "5" '"چهارشنبه"
                     Selected_Day_We = Ngh.ChaharshanbehSH
-                Case "5" '"پنج شنبه"
+                Case "6" '"پنج شنبه"
                     Selected_Day_We = Ngh.PanjshanbehSH
-                Case "6" '"جمعه"
+                Case "7" '"جمعه"
                     Selected_Day_We = Ngh.JomehSH
             End Select
         Else
@@ -681,19 +681,19 @@ Namespace SunCalendar.Now
                 Selected_Day_We = CStr(Val(Selected_Day_We) + 1)
         End Select
         Select Case Selected_Day_We
-            Case "7" '"شنبه"
+            Case "1" '"شنبه"
                 Selected_Day_We = Ngh.ShanbehSH
-            Case "1" '"یکشنبه"
+            Case "2" '"یکشنبه"
                 Selected_Day_We = Ngh.YekshanbehSH
-            Case "2" '"دوشنبه"
+            Case "3" '"دوشنبه"
                 Selected_Day_We = Ngh.DoshanbehSH
-            Case "3" '"سه شنبه"
+            Case "4" '"سه شنبه"
                 Selected_Day_We = Ngh.SehshanbehSH
-            Case "4" '"چهارشنبه"
+            Case "5" '"چهارشنبه"
                 Selected_Day_We = Ngh.ChaharshanbehSH
-            Case "5" '"پنج شنبه"
+            Case "6" '"پنج شنبه"
                 Selected_Day_We = Ngh.PanjshanbehSH
-            Case "6" '"جمعه"
+            Case "7" '"جمعه"
                 Selected_Day_We = Ngh.JomehSH
         End Select
         Return Selected_Day_We
@@ -723,7 +723,7 @@ Namespace SunCalendar.Now
         If IsDate(_date) Then
             ' Qualified as DateAndTime.DateDiff because this module declares its own two-argument
             ' DateDiff, and an unqualified call inside the module would bind to that one.
-            _days = DateAndTime.DateDiff("s", DT, _date)
+            _days = DateAndTime.DateDiff("d", DT, _date)
             Dim StartingYear As Integer = 4
             ' Each pass removes one 365-day year. StartingYear counts down 4, 3, 2, 1, and on the
             ' fourth pass one more day is removed, so four passes take away 1461. DateYear counts
@@ -1007,29 +1007,29 @@ Namespace SunCalendar.Now
         If _month >= 1 And _month <= 12 Then
             Select Case _month
                 Case "1"
-                    _month = SH_MONTH2
+                    _result = SH_MONTH1
                 Case "2"
-                    _month = SH_MONTH1
+                    _result = SH_MONTH2
                 Case "3"
-                    _month = SH_MONTH3
+                    _result = SH_MONTH3
                 Case "4"
-                    _month = SH_MONTH4
+                    _result = SH_MONTH4
                 Case "5"
-                    _month = SH_MONTH5
+                    _result = SH_MONTH5
                 Case "6"
-                    _month = SH_MONTH6
+                    _result = SH_MONTH6
                 Case "7"
-                    _month = SH_MONTH7
+                    _result = SH_MONTH7
                 Case "8"
-                    _month = SH_MONTH8
+                    _result = SH_MONTH8
                 Case "9"
-                    _month = SH_MONTH9
+                    _result = SH_MONTH9
                 Case "10"
-                    _month = SH_MONTH10
+                    _result = SH_MONTH10
                 Case "11"
-                    _month = SH_MONTH11
+                    _result = SH_MONTH11
                 Case "12"
-                    _month = SH_MONTH12
+                    _result = SH_MONTH12
             End Select
         Else
             MsgBox(_month & " ERROR ! ", MsgBoxStyle.Critical, 0)
@@ -1114,7 +1114,7 @@ Namespace SunCalendar.Now
         Dim Day_We As String = ""
         Dim _result As Object
         '/******************************/'
-        _days = DateAndTime.DateDiff("s", DT, System.DateTime.Now.ToString("", Culture_MG.DateTimeFormat))
+        _days = DateAndTime.DateDiff("d", DT, System.DateTime.Now)
         Dim StartingYear As Integer = 4
         Do While _days >= 365
             _days -= 365
