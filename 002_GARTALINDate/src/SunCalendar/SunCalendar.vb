@@ -928,7 +928,7 @@ Namespace SunCalendar
                     End If
                     yearText = Val(yearText) + 1
                 End While
-                yearText = yearText + 1331
+                yearText = Val(yearText) + 1331
                 yearStart = yearText + "/01/01"
 
                 If IsKabiseh(yearStart) = True Then
