@@ -73,11 +73,9 @@ Partial Public Class MonthViewCAL
                                    Format(_persianCalendar.GetDayOfMonth(e), "00")
             Dim MiDateTime As DateTime = SunCalendar.SunCalendar.Shamsi2Miladi(FaDate)
 
-            ' The Persian calendar gives the year, month and day of e. The SunCalendar helpers
+            ' FaDate holds the Persian calendar's year, month and day of e. The SunCalendar helpers
             ' then turn this text into the weekday, month name and year shown on the button.
-            Dim FADay As String = _persianCalendar.GetYear(e) & "/" & _
-                                  Format(_persianCalendar.GetMonth(e), "00") & "/" & _
-                                  Format(_persianCalendar.GetDayOfMonth(e), "00")
+            Dim FADay As String = FaDate
 
             btnJalali.Text = SunCalendar.SunCalendar.ShamsiWeekDay(FADay) & " " &
                              SunCalendar.SunCalendar.ShamsiDay(FADay) & " " &
@@ -149,9 +147,7 @@ Partial Public Class MonthViewCAL
 
             Dim MiDateTime As DateTime = SunCalendar.SunCalendar.Shamsi2Miladi(FaDate)
 
-            Dim FADay As String = _persianCalendar.GetYear(e) & "/" & _
-                                  Format(_persianCalendar.GetMonth(e), "00") & "/" & _
-                                  Format(_persianCalendar.GetDayOfMonth(e), "00")
+            Dim FADay As String = FaDate
 
             ' Jalali text is always year/MM/dd from PersianCalendar, whatever sysDateFormat
             ' is.

@@ -32,7 +32,6 @@ Namespace SunCalendar.Now
     Private Selected_TarRoz As Integer
 
     Private Culture_SH As New CultureInfo("en-US")
-    Private Culture_MG As New CultureInfo("fa-IR")
     Private Hijri_Calendar_SH As New System.Globalization.HijriCalendar
     Private Gregorian_Calendar_MG As New System.Globalization.GregorianCalendar(System.Globalization.GregorianCalendarTypes.USEnglish)
 
