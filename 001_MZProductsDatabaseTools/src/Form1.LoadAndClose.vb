@@ -9,10 +9,10 @@ Partial Public Class Form1
     ' The text is split on carriage return only, so with CRLF endings each later piece starts with
     ' a line feed. The Trim below removes it, and lines left empty are skipped. Duplicate names
     ' are all added, in file order.
-    Dim array() As String = sText.Split(Chr(13))
-    For i As Integer = 0 To array.Length - 1
-      If array(i).Trim <> "" Then
-        ComboBox1.Items.Add(array(i).Trim)
+    Dim lines() As String = sText.Split(Chr(13))
+    For i As Integer = 0 To lines.Length - 1
+      If lines(i).Trim <> "" Then
+        ComboBox1.Items.Add(lines(i).Trim)
       End If
     Next
     ' ComboBox2 must already hold at least one item, or setting index 0 throws.

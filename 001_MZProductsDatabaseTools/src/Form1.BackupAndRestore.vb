@@ -9,7 +9,7 @@ Partial Public Class Form1
     ''' This does a local backup by copying the product's Data.db to the chosen backup file. Only
     ''' list index 0 is handled here.
     ''' </summary>
-    Private Sub CButton1_ClickButtonArea(Sender As Object, e As MouseEventArgs) Handles btnBackUpLocal.ClickButtonArea
+    Private Sub btnBackUpLocal_ClickButtonArea(Sender As Object, e As MouseEventArgs) Handles btnBackUpLocal.ClickButtonArea
 
 
         If txtFrom.Text.Trim() IsNot String.Empty And txtTo.Text.Trim() IsNot String.Empty Then
@@ -18,23 +18,23 @@ Partial Public Class Form1
 
 
                 Case 0
-                    Dim c = Microsoft.VisualBasic.FileIO.FileSystem.GetFiles _
+                    Dim files = Microsoft.VisualBasic.FileIO.FileSystem.GetFiles _
                         (txtFrom.Text, FileIO.SearchOption.SearchAllSubDirectories)
 
-                    For i = 0 To c.Count - 1
+                    For i = 0 To files.Count - 1
 
-                        If c(i).Contains("ChequePrintBasic.exe") Or c(i).Contains("ChequePrintPro.exe") _
-                        Or c(i).Contains("ChequePrintUltimate.exe") Then
+                        If files(i).Contains("ChequePrintBasic.exe") Or files(i).Contains("ChequePrintPro.exe") _
+                        Or files(i).Contains("ChequePrintUltimate.exe") Then
 
                             ' The inner loop rescans the whole recursive list, so the first
                             ' Data.db anywhere under the folder is used, not necessarily the one
                             ' beside the executable.
-                            For j = 0 To c.Count - 1
+                            For j = 0 To files.Count - 1
 
-                                If c(j).EndsWith("Data.db") Then
+                                If files(j).EndsWith("Data.db") Then
 
                                     Try
-                                        mduCodes.Copy(c(j), txtTo.Text, ProgressBar1)
+                                        mduCodes.Copy(files(j), txtTo.Text, ProgressBar1)
                                     Catch ex As Exception
                                         ShowMessage(Me, ex.Message)
                                     End Try
@@ -101,7 +101,7 @@ Partial Public Class Form1
     ''' This restores by copying the chosen backup file over the product's Data.db. The direction is
     ''' the reverse of the local backup.
     ''' </summary>
-    Private Sub CButton1_ClickButtonArea_1(Sender As Object, e As MouseEventArgs) Handles CButton1.ClickButtonArea
+    Private Sub CButton1_ClickButtonArea(Sender As Object, e As MouseEventArgs) Handles CButton1.ClickButtonArea
 
         If txtpPath.Text.Trim() IsNot String.Empty And txtbPath.Text.Trim() IsNot String.Empty Then
 
@@ -109,23 +109,23 @@ Partial Public Class Form1
 
                 Case 0
 
-                    Dim c = Microsoft.VisualBasic.FileIO.FileSystem.GetFiles _
+                    Dim files = Microsoft.VisualBasic.FileIO.FileSystem.GetFiles _
                             (txtpPath.Text, FileIO.SearchOption.SearchAllSubDirectories)
 
-                    For i = 0 To c.Count - 1
+                    For i = 0 To files.Count - 1
 
-                        If c(i).Contains("ChequePrintBasic.exe") Or c(i).Contains("ChequePrintPro.exe") _
-                        Or c(i).Contains("ChequePrintUltimate.exe") Then
+                        If files(i).Contains("ChequePrintBasic.exe") Or files(i).Contains("ChequePrintPro.exe") _
+                        Or files(i).Contains("ChequePrintUltimate.exe") Then
 
-                            For j = 0 To c.Count - 1
+                            For j = 0 To files.Count - 1
 
-                                If c(j).EndsWith("Data.db") Then
+                                If files(j).EndsWith("Data.db") Then
 
                                     ' On failure the message is shown and the inner loop moves on
                                     ' to the next Data.db. If none succeeds, the "not found"
                                     ' message follows.
                                     Try
-                                        mduCodes.Copy(txtbPath.Text, c(j), ProgressBar2)
+                                        mduCodes.Copy(txtbPath.Text, files(j), ProgressBar2)
 
                                     Catch ex As Exception
                                         ShowMessage(Me, "To restore the data first, close the TelvaLin Cheque Print and then try again.")
@@ -151,19 +151,19 @@ Partial Public Class Form1
 
                 Case 1
 
-                    Dim c = Microsoft.VisualBasic.FileIO.FileSystem.GetFiles _
+                    Dim files = Microsoft.VisualBasic.FileIO.FileSystem.GetFiles _
                            (txtpPath.Text, FileIO.SearchOption.SearchAllSubDirectories)
 
-                    For i = 0 To c.Count - 1
+                    For i = 0 To files.Count - 1
 
-                        If c(i).Contains("GARTALIN Cheque Print Ultimate.exe") Then
+                        If files(i).Contains("GARTALIN Cheque Print Ultimate.exe") Then
 
-                            For j = 0 To c.Count - 1
+                            For j = 0 To files.Count - 1
 
-                                If c(j).EndsWith("Data.db") Then
+                                If files(j).EndsWith("Data.db") Then
 
                                     Try
-                                        mduCodes.Copy(txtbPath.Text, c(j), ProgressBar2)
+                                        mduCodes.Copy(txtbPath.Text, files(j), ProgressBar2)
 
                                     Catch ex As Exception
                                         MessageBox.Show(ex.Message)
@@ -187,19 +187,19 @@ Partial Public Class Form1
 
                 Case 2
 
-                    Dim c = Microsoft.VisualBasic.FileIO.FileSystem.GetFiles _
+                    Dim files = Microsoft.VisualBasic.FileIO.FileSystem.GetFiles _
                                        (txtpPath.Text, FileIO.SearchOption.SearchAllSubDirectories)
 
-                    For i = 0 To c.Count - 1
+                    For i = 0 To files.Count - 1
 
-                        If c(i).Contains("GARTALIN Cheque Print Ultimate.exe") Then
+                        If files(i).Contains("GARTALIN Cheque Print Ultimate.exe") Then
 
-                            For j = 0 To c.Count - 1
+                            For j = 0 To files.Count - 1
 
-                                If c(j).EndsWith("Data.db") Then
+                                If files(j).EndsWith("Data.db") Then
 
                                     Try
-                                        mduCodes.Copy(txtbPath.Text, c(j), ProgressBar2)
+                                        mduCodes.Copy(txtbPath.Text, files(j), ProgressBar2)
 
                                     Catch ex As Exception
                                         MessageBox.Show(ex.Message)
@@ -223,19 +223,19 @@ Partial Public Class Form1
 
                 Case 3
 
-                    Dim c = Microsoft.VisualBasic.FileIO.FileSystem.GetFiles _
+                    Dim files = Microsoft.VisualBasic.FileIO.FileSystem.GetFiles _
                                        (txtpPath.Text, FileIO.SearchOption.SearchAllSubDirectories)
 
-                    For i = 0 To c.Count - 1
+                    For i = 0 To files.Count - 1
 
-                        If c(i).Contains("GARTALIN Cheque Print Ultimate.exe") Then
+                        If files(i).Contains("GARTALIN Cheque Print Ultimate.exe") Then
 
-                            For j = 0 To c.Count - 1
+                            For j = 0 To files.Count - 1
 
-                                If c(j).EndsWith("Data.db") Then
+                                If files(j).EndsWith("Data.db") Then
 
                                     Try
-                                        mduCodes.Copy(txtbPath.Text, c(j), ProgressBar2)
+                                        mduCodes.Copy(txtbPath.Text, files(j), ProgressBar2)
 
                                     Catch ex As Exception
                                         MessageBox.Show(ex.Message)
@@ -297,7 +297,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub TextBoxControl1_btn2Click_1(sender As Object, e As EventArgs) Handles txtbackTo.btn2Click
+    Private Sub txtbackTo_btn2Click(sender As Object, e As EventArgs) Handles txtbackTo.btn2Click
 
         Dim sf As New SaveFileDialog
 
@@ -348,10 +348,10 @@ Partial Public Class Form1
                     Connection.Open()
                     ' The backup file is written by the SQL Server service to a path on the server
                     ' machine, not the local one.
-                    Dim SqlCommand As New SqlCommand("backup database @DatabaseName to disk=@BackupPath", Connection)
-                    SqlCommand.Parameters.AddWithValue("@DatabaseName", Me.txtDataBaseName.Text)
-                    SqlCommand.Parameters.AddWithValue("@BackupPath", Me.txtbackTo.Text)
-                    SqlCommand.ExecuteNonQuery()
+                    Dim backupCommand As New SqlCommand("backup database @DatabaseName to disk=@BackupPath", Connection)
+                    backupCommand.Parameters.AddWithValue("@DatabaseName", Me.txtDataBaseName.Text)
+                    backupCommand.Parameters.AddWithValue("@BackupPath", Me.txtbackTo.Text)
+                    backupCommand.ExecuteNonQuery()
                 End Using
                 ShowMessage(Me, "DataBase successfully backed up.", "Backup Finished")
             Catch ex As Exception
@@ -398,24 +398,24 @@ Partial Public Class Form1
                     ' every ] doubled: a]b becomes [a]]b]. Taking it offline first means open
                     ' connections cannot block the restore. NO_WAIT makes the statement fail at once
                     ' rather than wait for them.
-                    Dim SqlCommand5 As New SqlCommand("ALTER DATABASE [" + TextBoxControl3.Text.Replace("]", "]]") + "] SET Offline WITH NO_WAIT", Connection)
-                    SqlCommand5.ExecuteNonQuery()
+                    Dim offlineCommand As New SqlCommand("ALTER DATABASE [" + TextBoxControl3.Text.Replace("]", "]]") + "] SET Offline WITH NO_WAIT", Connection)
+                    offlineCommand.ExecuteNonQuery()
 
 
                     Try
                         ' RESTORE, like BACKUP, accepts variables for the database name and the disk
                         ' path. The file picked in the dialog is restored; its path is resolved on the
                         ' server machine, not on this one.
-                        Dim SqlCommand As New SqlCommand("restore database @DatabaseName from disk=@BackupPath", Connection)
-                        SqlCommand.Parameters.AddWithValue("@DatabaseName", TextBoxControl3.Text)
-                        SqlCommand.Parameters.AddWithValue("@BackupPath", [of].FileName)
-                        SqlCommand.ExecuteNonQuery()
+                        Dim restoreCommand As New SqlCommand("restore database @DatabaseName from disk=@BackupPath", Connection)
+                        restoreCommand.Parameters.AddWithValue("@DatabaseName", TextBoxControl3.Text)
+                        restoreCommand.Parameters.AddWithValue("@BackupPath", [of].FileName)
+                        restoreCommand.ExecuteNonQuery()
 
 
                     Finally
                         ' The database is brought back online whether or not the restore succeeded.
-                        Dim SqlCommand1 As New SqlCommand("ALTER DATABASE [" + TextBoxControl3.Text.Replace("]", "]]") + "] SET Online", Connection)
-                        SqlCommand1.ExecuteNonQuery()
+                        Dim onlineCommand As New SqlCommand("ALTER DATABASE [" + TextBoxControl3.Text.Replace("]", "]]") + "] SET Online", Connection)
+                        onlineCommand.ExecuteNonQuery()
                     End Try
                 End Using
 
@@ -461,7 +461,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub txtPath_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtpPath.ButtonClick
+    Private Sub txtpPath_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtpPath.ButtonClick
 
         Dim fb As New FolderBrowserDialog
 
