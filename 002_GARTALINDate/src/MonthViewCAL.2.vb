@@ -6,54 +6,49 @@ Partial Public Class MonthViewCAL
     Public Event DayClick As DayClickEventHandler
 
 
-#Region "PartD"
-
     ''' <summary>
-    ''' Handles all 42 day cells (six weeks of seven days). The sender arrives in e and the
-    ''' EventArgs in s. Each cell's Tag holds its date as "yyyy/MM/dd" in the active calendar, as
-    ''' FillDayCells writes it.
+    ''' Handles all 42 day cells (six weeks of seven days). Each cell's Tag holds its date as
+    ''' "yyyy/MM/dd" in the active calendar, as FillDayCells writes it.
     ''' </summary>
-    Private Sub OnSelectedDateClick(ByVal e As Object, ByVal s As System.EventArgs) Handles _
+    Private Sub OnSelectedDateClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
             DM1.Click, DM2.Click, DM3.Click, DM4.Click, DM5.Click, DM6.Click, DM7.Click, DM8.Click, DM9.Click, DM10.Click,
             DM11.Click, DM12.Click, DM13.Click, DM14.Click, DM15.Click, DM16.Click, DM17.Click, DM18.Click, DM19.Click,
             DM20.Click, DM21.Click, DM22.Click, DM23.Click, DM24.Click, DM25.Click, DM26.Click, DM27.Click, DM28.Click,
             DM29.Click, DM30.Click, DM31.Click, DM32.Click, DM33.Click, DM34.Click, DM35.Click, DM36.Click, DM37.Click,
             DM38.Click, DM39.Click, DM40.Click, DM41.Click, DM42.Click
-        Dim sSelecctedDate As String
-        sSelecctedDate = e.Tag
-        _caption = sSelecctedDate
+        Dim cellDate As String
+        cellDate = sender.Tag
+        _selectedDateText = cellDate
 
-        Dim adate As DateTime
-        Dim dateparts() As String
-        ' qDate and _caption are set before DayClick is raised, so handlers can read the chosen
-        ' date.
+        Dim clickedDate As DateTime
+        ' qDate and _selectedDateText are set before DayClick is raised, so handlers can read the
+        ' chosen date.
         If Me.CalenderType = CalendarStyle.Gregorian Then
-            adate = DateTime.ParseExact(sSelecctedDate, "yyyy/MM/dd", _gregorianCulture)
+            clickedDate = DateTime.ParseExact(cellDate, "yyyy/MM/dd", _gregorianCulture)
             btnSelected.RightToLeft = System.Windows.Forms.RightToLeft.No
 
 
-            btnSelected.Text = "Selected Date: " & sSelecctedDate
-            qDate = adate
+            btnSelected.Text = "Selected Date: " & cellDate
+            qDate = clickedDate
         ElseIf Me.CalenderType = CalendarStyle.Hijri Then
-            adate = DateTime.ParseExact(sSelecctedDate, "yyyy/MM/dd", _hijriCulture)
-            ' Hijri cells are shifted by _dayOffset days, so the shift is removed after parsing to
-            ' get qDate.
-            adate = adate.AddDays(-1 * _dayOffset)
+            clickedDate = DateTime.ParseExact(cellDate, "yyyy/MM/dd", _hijriCulture)
+            ' Hijri cells are shifted by _hijriCorrection days, so the shift is removed after parsing
+            ' to get qDate.
+            clickedDate = clickedDate.AddDays(-1 * _hijriCorrection)
             btnSelected.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-            btnSelected.Text = " تاريخ مختار : " & sSelecctedDate
-            qDate = adate
+            btnSelected.Text = " تاريخ مختار : " & cellDate
+            qDate = clickedDate
 
         Else
-            Dim s2g As String = SunCalendar.SunCalendar.Shamsi2Miladi(sSelecctedDate)
-            dateparts = sSelecctedDate.Split(CChar("/"))
+            Dim s2g As String = SunCalendar.SunCalendar.Shamsi2Miladi(cellDate)
             btnSelected.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-            btnSelected.Text = " تاريخ مختار : " & sSelecctedDate
-            qDate = SunCalendar.SunCalendar.Shamsi2MiladiD(sSelecctedDate)
+            btnSelected.Text = " تاريخ مختار : " & cellDate
+            qDate = SunCalendar.SunCalendar.Shamsi2MiladiD(cellDate)
 
         End If
         ' Picking today's cell hides the selected-date strip by collapsing column 0 to width 0.
         ' Any other day shows it at width 100.
-        If sSelecctedDate = DToday.Tag Then
+        If cellDate = DToday.Tag Then
             btnSelected.Visible = False
             tblConversions.ColumnStyles(0).Width = 0
 
@@ -66,17 +61,15 @@ Partial Public Class MonthViewCAL
 
 
         ' The day cell is passed on as the sender, so handlers can read its Text.
-        RaiseEvent DayClick(e, s)
+        RaiseEvent DayClick(sender, e)
     End Sub
-
-#End Region
 
 
     ''' <summary>
     ''' Column 1 holds the day grid and column 2 the month/year grid. Setting their widths to 0 and
     ''' 100 swaps which one is visible.
     ''' </summary>
-    Private Sub ShowYearView(ByVal e As Object, ByVal s As System.EventArgs) Handles DMonth.Click
+    Private Sub ShowYearView(ByVal sender As Object, ByVal e As System.EventArgs) Handles DMonth.Click
         _viewMode = ViewMode.Year
         tblViewer.ColumnStyles(1).Width = 0
         tblViewer.ColumnStyles(2).Width = 100
@@ -135,12 +128,12 @@ Partial Public Class MonthViewCAL
         MonthButton11.Tag = 11
         MonthButton12.Tag = 12
 
-        ' btnT holds the year being viewed. For Hijri that year is kept in _firstDayOfWeek, and
-        ' OnTitleClick reads it back the same way.
+        ' btnT holds the year being viewed, from the active calendar's year field, which
+        ' OnMonthButtonClick sets back from it.
         If Me.CalenderType = CalendarStyle.Gregorian Then
-            btnT.Text = CStr(_gregorianMonth)
+            btnT.Text = CStr(_gregorianYear)
         ElseIf Me.CalenderType = CalendarStyle.Hijri Then
-            btnT.Text = CStr(_firstDayOfWeek)
+            btnT.Text = CStr(_hijriYear)
         Else
             btnT.Text = CStr(_jalaliYear)
         End If
@@ -155,7 +148,7 @@ Partial Public Class MonthViewCAL
     ''' Each click zooms out one level: Year to Decade, Decade to Century. In Century view the mode
     ''' stays the same, and rebuilding from the "start-end" text gives the same page.
     ''' </summary>
-    Private Sub OnNextPageClick(ByVal e As Object, ByVal s As System.EventArgs) Handles btnT.Click
+    Private Sub OnTitleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnT.Click
         If _viewMode = ViewMode.Year Then
             _viewMode = ViewMode.Decade
         ElseIf _viewMode = ViewMode.Decade Then
@@ -224,7 +217,7 @@ Partial Public Class MonthViewCAL
     ''' Zooms in one level for whichever of the 12 buttons was clicked. Year goes to Month, Decade
     ''' to Year, Century to Decade.
     ''' </summary>
-    Private Sub OnTitleClick(sender As Object, s As EventArgs) Handles MonthButton12.Click, MonthButton11.Click, MonthButton10.Click, MonthButton9.Click, MonthButton8.Click, MonthButton7.Click, MonthButton6.Click, MonthButton5.Click, MonthButton4.Click, MonthButton3.Click, MonthButton2.Click, MonthButton1.Click
+    Private Sub OnMonthButtonClick(sender As Object, e As EventArgs) Handles MonthButton12.Click, MonthButton11.Click, MonthButton10.Click, MonthButton9.Click, MonthButton8.Click, MonthButton7.Click, MonthButton6.Click, MonthButton5.Click, MonthButton4.Click, MonthButton3.Click, MonthButton2.Click, MonthButton1.Click
         If _viewMode = ViewMode.Year Then
             _viewMode = ViewMode.Month
             tblViewer.ColumnStyles(1).Width = 100
@@ -234,15 +227,15 @@ Partial Public Class MonthViewCAL
             ' btnT.Text must be a plain year here. Each calendar keeps its own year and month
             ' fields, so switching calendars keeps the others.
             If Me.CalenderType = CalendarStyle.Gregorian Then
-                _gregorianMonth = CType(btnT.Text, Integer)
-                _dayIndex = CType(sender.Tag, Integer)
+                _gregorianYear = CType(btnT.Text, Integer)
+                _gregorianMonth = CType(sender.Tag, Integer)
             ElseIf Me.CalenderType = CalendarStyle.Hijri Then
-                _firstDayOfWeek = CType(btnT.Text, Integer)
+                _hijriYear = CType(btnT.Text, Integer)
                 _hijriMonth = CType(sender.Tag, Integer)
             Else
 
                 _jalaliYear = CType(btnT.Text, Integer)
-                _columnCount = CType(sender.Tag, Integer)
+                _jalaliMonth = CType(sender.Tag, Integer)
 
 
             End If
@@ -348,10 +341,10 @@ Partial Public Class MonthViewCAL
 
     ''' <summary>
     ''' Jumps straight back to the current month from Year, Decade or Century view. It clears
-    ''' _cachedDayOffset first so GetToday starts without a cached shift.
+    ''' _monthStep first so GetToday starts without a pending month step.
     ''' </summary>
-    Private Sub OnMonthViewClick(ByVal e As Object, ByVal s As System.EventArgs) Handles btnToday.Click
-        _cachedDayOffset = 0
+    Private Sub OnMonthViewClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnToday.Click
+        _monthStep = 0
         _viewMode = ViewMode.Month
 
 
@@ -371,21 +364,21 @@ Partial Public Class MonthViewCAL
 
 #End Region
 
-#Region "OnMonthDayClick"
+#Region "OnTodayClick"
     ''' <summary>
     ''' Clicking today's cell rebuilds the view around the current date before reporting it.
     ''' </summary>
-    Private Sub OnMonthDayClick(ByVal e As Object, ByVal s As System.EventArgs) Handles DToday.Click
-        _cachedDayOffset = 0
+    Private Sub OnTodayClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DToday.Click
+        _monthStep = 0
 
         GetToday()
 
-        ' _caption is set after GetToday, so DayClick handlers see the clicked
+        ' _selectedDateText is set after GetToday, so DayClick handlers see the clicked
         ' text.
-        _caption = e.text
+        _selectedDateText = sender.text
 
 
-        RaiseEvent DayClick(e, s)
+        RaiseEvent DayClick(sender, e)
         ' The strip is hidden after DayClick is raised, so any change a handler makes to it is
         ' overridden here.
         btnSelected.Visible = False

@@ -8,23 +8,23 @@ Imports System.Globalization
 Partial Public Class MonthViewCAL
     Inherits UserControl
 #Region "Calendar Navigation"
-    Private Sub NavigateNext(ByVal e As Object, ByVal s As System.EventArgs) Handles DNextMonth.Click, DNext.Click, GlassButton4.Click
+    Private Sub NavigateNext(ByVal sender As Object, ByVal e As System.EventArgs) Handles DNextMonth.Click, DNext.Click, GlassButton4.Click
         ' The step is stored in the field before NextMonth gets it. Forward is always +1
         ' month, one step per click.
-        _cachedDayOffset = 1
+        _monthStep = 1
         If CalendarViewMode = ViewMode.Month Then
             If CalenderType = CalendarStyle.Gregorian Then
                 ' NextMonth moves the year and month fields and returns them slash-separated. Its
                 ' first two fields go to RefreshCalendar in the same order.
-                Dim parts = NextMonth(_gregorianMonth, _dayIndex, _cachedDayOffset).Split("/")
+                Dim parts = NextMonth(_gregorianYear, _gregorianMonth, _monthStep).Split("/")
                 RefreshCalendar(parts(0), parts(1))
             ElseIf CalenderType = CalendarStyle.Hijri Then
                 ' The Hijri view passes its own fields, so moving here leaves the Gregorian and
                 ' Jalali state alone.
-                Dim parts = NextMonth(_firstDayOfWeek, _hijriMonth, _cachedDayOffset).Split("/")
+                Dim parts = NextMonth(_hijriYear, _hijriMonth, _monthStep).Split("/")
                 RefreshCalendar(parts(0), parts(1))
             ElseIf CalenderType = CalendarStyle.Jalali Then
-                Dim parts = NextMonth(_jalaliYear, _columnCount, _cachedDayOffset).Split("/")
+                Dim parts = NextMonth(_jalaliYear, _jalaliMonth, _monthStep).Split("/")
                 RefreshCalendar(parts(0), parts(1))
             End If
         ElseIf CalendarViewMode = ViewMode.Year Then
@@ -80,18 +80,18 @@ Partial Public Class MonthViewCAL
             MonthButton12.Text = firstYear + 100 & " - " & firstYear + 109
         End If
     End Sub
-    Private Sub NavigatePrevious(ByVal e As Object, ByVal s As System.EventArgs) Handles DPrevMonth.Click, DPrev.Click, GlassButton3.Click
+    Private Sub NavigatePrevious(ByVal sender As Object, ByVal e As System.EventArgs) Handles DPrevMonth.Click, DPrev.Click, GlassButton3.Click
         ' Backward is always -1 month and goes through the same NextMonth path as forward.
-        _cachedDayOffset = -1
+        _monthStep = -1
         If CalendarViewMode = ViewMode.Month Then
             If CalenderType = CalendarStyle.Gregorian Then
-                Dim parts = NextMonth(_gregorianMonth, _dayIndex, _cachedDayOffset).Split("/")
+                Dim parts = NextMonth(_gregorianYear, _gregorianMonth, _monthStep).Split("/")
                 RefreshCalendar(parts(0), parts(1))
             ElseIf CalenderType = CalendarStyle.Hijri Then
-                Dim parts = NextMonth(_firstDayOfWeek, _hijriMonth, _cachedDayOffset).Split("/")
+                Dim parts = NextMonth(_hijriYear, _hijriMonth, _monthStep).Split("/")
                 RefreshCalendar(parts(0), parts(1))
             ElseIf CalenderType = CalendarStyle.Jalali Then
-                Dim parts = NextMonth(_jalaliYear, _columnCount, _cachedDayOffset).Split("/")
+                Dim parts = NextMonth(_jalaliYear, _jalaliMonth, _monthStep).Split("/")
                 RefreshCalendar(parts(0), parts(1))
             End If
         ElseIf CalendarViewMode = ViewMode.Year Then
@@ -141,10 +141,10 @@ Partial Public Class MonthViewCAL
     Property CalendarBorderColor As Color
         Get
             ' The setter only stores the colour; nothing is redrawn here.
-            Return _selectionColor
+            Return _calendarBorderColor
         End Get
         Set(ByVal value As Color)
-            _selectionColor = value
+            _calendarBorderColor = value
         End Set
     End Property
     Property qDate As Date
@@ -182,20 +182,20 @@ Partial Public Class MonthViewCAL
     <Category("Calendar Appearance")>
     Property SubtitleFont As Font
         Get
-            Return _dayFont
+            Return _subtitleFont
         End Get
         Set(ByVal value As Font)
-            _dayFont = value
+            _subtitleFont = value
             UpdateFonts()
         End Set
     End Property
     <Category("Calendar Appearance")>
     Property DaysFont As Font
         Get
-            Return _dayFont2
+            Return _daysFont
         End Get
         Set(ByVal value As Font)
-            _dayFont2 = value
+            _daysFont = value
             GetToday()
         End Set
     End Property
@@ -222,50 +222,50 @@ Partial Public Class MonthViewCAL
     <Category("Calendar Appearance")>
     Property MonthNameFont As Font
         Get
-            Return _yearFont
+            Return _monthNameFont
         End Get
         Set(ByVal value As Font)
-            _yearFont = value
+            _monthNameFont = value
             UpdateFonts()
         End Set
     End Property
     <Category("Calendar Appearance")>
     Property OptionButtonFont As Font
         Get
-            Return _buttonFont
+            Return _optionButtonFont
         End Get
         Set(ByVal value As Font)
-            _buttonFont = value
+            _optionButtonFont = value
             UpdateFonts()
         End Set
     End Property
     <Category("Calendar Appearance")>
     Property ThisMonthDayColor As Color
         Get
-            Return _backColor
+            Return _thisMonthDayColor
         End Get
         Set(ByVal value As Color)
-            _backColor = value
+            _thisMonthDayColor = value
             GetToday()
         End Set
     End Property
     <Category("Calendar Appearance")>
     Property LastMonthDayColor As Color
         Get
-            Return _foreColor
+            Return _lastMonthDayColor
         End Get
         Set(ByVal value As Color)
-            _foreColor = value
+            _lastMonthDayColor = value
             GetToday()
         End Set
     End Property
     <Category("Calendar Appearance")>
     Property NextMonthDaysColor As Color
         Get
-            Return _borderColor
+            Return _nextMonthDaysColor
         End Get
         Set(ByVal value As Color)
-            _borderColor = value
+            _nextMonthDaysColor = value
             GetToday()
         End Set
     End Property
@@ -296,32 +296,32 @@ Partial Public Class MonthViewCAL
     <Category("Calendar Options")>
     Property ShowPrevMonth As Boolean
         Get
-            Return _showHolidays
+            Return _showPrevMonth
         End Get
         Set(ByVal value As Boolean)
-            _showHolidays = value
+            _showPrevMonth = value
             GetToday()
         End Set
     End Property
     <Category("Calendar Options")>
     Property ShowNextMonth As Boolean
         Get
-            Return _showEvents
+            Return _showNextMonth
         End Get
         Set(ByVal value As Boolean)
-            _showEvents = value
+            _showNextMonth = value
             GetToday()
         End Set
     End Property
     <Category("Calendar Options")>
     Property WeekStartDay As WeekDayGregorian
         Get
-            Return _firstWeekDay
+            Return _weekStartDay
         End Get
         Set(ByVal value As WeekDayGregorian)
             ' The start day changes both the header order and the cell layout, so both are
             ' rebuilt.
-            _firstWeekDay = value
+            _weekStartDay = value
             RefreshWeekdayHeaders()
             GetToday()
         End Set
@@ -340,20 +340,20 @@ Partial Public Class MonthViewCAL
     <Category("Calendar Options")>
     Property FirstHoliday As WeekDayGregorian
         Get
-            Return _weekStartDay
+            Return _firstHoliday
         End Get
         Set(ByVal value As WeekDayGregorian)
-            _weekStartDay = value
+            _firstHoliday = value
             GetToday()
         End Set
     End Property
     <Category("Calendar Options")>
     Property SecondHoliday As WeekDayGregorian
         Get
-            Return _weekEndDay
+            Return _secondHoliday
         End Get
         Set(ByVal value As WeekDayGregorian)
-            _weekEndDay = value
+            _secondHoliday = value
             GetToday()
         End Set
     End Property

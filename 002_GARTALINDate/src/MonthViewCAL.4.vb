@@ -6,17 +6,17 @@ Partial Public Class MonthViewCAL
     Inherits System.Windows.Forms.UserControl
 
     ''' <summary>
-    ''' Number of days the Hijri display is shifted. Setting it clears the cached offset, then
+    ''' Number of days the Hijri display is shifted. Setting it clears the month step, then
     ''' rebuilds the today button and the month so both use the new value.
     ''' </summary>
     <Category("Calendar Options")> _
     Public Property HijriCorrection() As Integer
         Get
-            Return _dayOffset
+            Return _hijriCorrection
         End Get
         Set(ByVal value As Integer)
-            _dayOffset = value
-            _cachedDayOffset = 0
+            _hijriCorrection = value
+            _monthStep = 0
             UpdateTodayButton()
             GetToday()
             ' The earlier selection was computed with the old offset, so it is hidden and its
@@ -29,7 +29,7 @@ Partial Public Class MonthViewCAL
     <Category("Calendar Appearance")> _
     Public ReadOnly Property SelectedDate() As String
         Get
-            Return _caption
+            Return _selectedDateText
         End Get
     End Property
 
@@ -278,10 +278,10 @@ Partial Public Class MonthViewCAL
             DToday.Tag = Date.Now.ToString("yyyy/MM/dd", _gregorianCulture)
 
         ElseIf CalenderType = CalendarStyle.Hijri Then
-            ' Both Hijri strings take _dayOffset, so today moves with HijriCorrection.
-            DToday.Text = Dates.HDateNowLong(_dayOffset)
+            ' Both Hijri strings take _hijriCorrection, so today moves with HijriCorrection.
+            DToday.Text = Dates.HDateNowLong(_hijriCorrection)
 
-            DToday.Tag = Dates.HDateNow(_dayOffset)
+            DToday.Tag = Dates.HDateNow(_hijriCorrection)
 
         Else
             Dim tagdate = Date.Now.ToString("yyyy/MM/dd", _gregorianCulture)
@@ -310,9 +310,7 @@ Partial Public Class MonthViewCAL
     ''' and sets the month caption.
     ''' </summary>
     Private Sub RefreshCalendar(ByVal pYear As Integer, ByVal pMonth As Integer)
-        ' clear engine
-
-        Dim chosen_day As Integer = -1
+        Dim firstWeekday As Integer = -1
 
         ' The 42 cells are six rows of seven. All of them are blanked first so that days from a
         ' longer month do not linger. tblDays must contain controls named D1 to D42.
@@ -329,14 +327,14 @@ Partial Public Class MonthViewCAL
             d1 = Date.ParseExact(pYear & "/" & Format(pMonth, "00") & "/01", "yyyy/MM/dd", _gregorianCulture)
             Dim DayOfWeek1st As String
 
-            ' Dayodd gets the culture's abbreviated weekday name, so it must recognise
+            ' WeekdayNumber gets the culture's abbreviated weekday name, so it must recognise
             ' abbreviations in that culture's language.
             DayOfWeek1st = d1.ToString("ddd", _gregorianCulture)
-            chosen_day = Dayodd(DayOfWeek1st)
+            firstWeekday = WeekdayNumber(DayOfWeek1st)
 
             Dim DaysToPrint As Integer = System.DateTime.DaysInMonth(d1.Year, d1.Month)
 
-            FillDayCells(chosen_day, DaysToPrint, d1.Year, d1.Month)
+            FillDayCells(firstWeekday, DaysToPrint, d1.Year, d1.Month)
 
 
         ElseIf CalenderType = CalendarStyle.Hijri Then
@@ -348,22 +346,22 @@ Partial Public Class MonthViewCAL
             ' Subtracting the correction moves the weekday of the first day back. With an offset
             ' of 1, a month starting on Monday is drawn from Sunday. No culture is passed, so the
             ' abbreviation follows the current thread culture.
-            Dim DayOfWeek1st = d1.AddDays(-1 * _dayOffset).ToString("ddd")
-            chosen_day = Dayodd(DayOfWeek1st)
-            ' The month length comes from the culture's calendar and does not include _dayOffset.
+            Dim DayOfWeek1st = d1.AddDays(-1 * _hijriCorrection).ToString("ddd")
+            firstWeekday = WeekdayNumber(DayOfWeek1st)
+            ' The month length comes from the culture's calendar and does not include _hijriCorrection.
             Dim DaysToPrint = _hijriCulture.Calendar.GetDaysInMonth(pYear, pMonth)
-            FillDayCells(chosen_day, DaysToPrint, pYear, pMonth)
+            FillDayCells(firstWeekday, DaysToPrint, pYear, pMonth)
 
         Else
 
             ' pYear and pMonth are Persian calendar values here.
             Dim d1 As New Date(pYear, pMonth, 1, _persianCalendar)
             Dim DayOfWeek1st = d1.ToString("ddd", _jalaliCulture)
-            chosen_day = Dayodd(DayOfWeek1st)
+            firstWeekday = WeekdayNumber(DayOfWeek1st)
 
             Dim DaysToPrint = SunCalendar.SunCalendar.DaysInMonth(pYear, pMonth)
 
-            FillDayCells(chosen_day, DaysToPrint, pYear, pMonth)
+            FillDayCells(firstWeekday, DaysToPrint, pYear, pMonth)
 
         End If
 

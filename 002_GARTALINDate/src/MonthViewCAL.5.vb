@@ -10,15 +10,15 @@ Partial Public Class MonthViewCAL
     ''' </summary>
     Private Sub FillDayCells(ByVal dayInWeek As Integer, ByVal daysInMonth As Integer, ByVal year As Integer, ByVal month As Integer)
         ' One bold copy of the day font is shared by all seven weekday header buttons.
-        Dim MyNewFont As New Font(_dayFont2.FontFamily, _dayFont2.Size, FontStyle.Bold)
+        Dim boldDaysFont As New Font(_daysFont.FontFamily, _daysFont.Size, FontStyle.Bold)
 
-        WeekdayButton1.Font = MyNewFont
-        WeekdayButton2.Font = MyNewFont
-        WeekdayButton3.Font = MyNewFont
-        WeekdayButton4.Font = MyNewFont
-        WeekdayButton5.Font = MyNewFont
-        WeekdayButton6.Font = MyNewFont
-        WeekdayButton7.Font = MyNewFont
+        WeekdayButton1.Font = boldDaysFont
+        WeekdayButton2.Font = boldDaysFont
+        WeekdayButton3.Font = boldDaysFont
+        WeekdayButton4.Font = boldDaysFont
+        WeekdayButton5.Font = boldDaysFont
+        WeekdayButton6.Font = boldDaysFont
+        WeekdayButton7.Font = boldDaysFont
 
         WeekdayButton1.ColorFillSolid = _daysTitleBackColor
         WeekdayButton2.ColorFillSolid = _daysTitleBackColor
@@ -96,8 +96,8 @@ Partial Public Class MonthViewCAL
                         ' Tag is the year as given, then month and day padded to two digits,
                         ' joined by slashes. The neighbour-month cells below use the same layout.
                         tblDays.Controls("D" & (I + 7 + dayInWeek - 1)).Tag = year & "/" & Format(month, "00") & "/" & Format(I, "00")
-                        tblDays.Controls("D" & (I + 7 + dayInWeek - 1)).Font = _dayFont2
-                        tblDays.Controls("D" & (I + 7 + dayInWeek - 1)).ForeColor = _backColor
+                        tblDays.Controls("D" & (I + 7 + dayInWeek - 1)).Font = _daysFont
+                        tblDays.Controls("D" & (I + 7 + dayInWeek - 1)).ForeColor = _thisMonthDayColor
                     Next
 
                 Else
@@ -106,8 +106,8 @@ Partial Public Class MonthViewCAL
                     For I As Integer = 1 To daysInMonth
                         tblDays.Controls("D" & (I + dayInWeek - 1)).Text = Format(I, "00")
                         tblDays.Controls("D" & (I + dayInWeek - 1)).Tag = year & "/" & Format(month, "00") & "/" & Format(I, "00")
-                        tblDays.Controls("D" & (I + dayInWeek - 1)).Font = _dayFont2
-                        tblDays.Controls("D" & (I + dayInWeek - 1)).ForeColor = _backColor
+                        tblDays.Controls("D" & (I + dayInWeek - 1)).Font = _daysFont
+                        tblDays.Controls("D" & (I + dayInWeek - 1)).ForeColor = _thisMonthDayColor
                     Next
                 End If
             Case WeekDayGregorian.Sunday
@@ -117,8 +117,8 @@ Partial Public Class MonthViewCAL
                     For I As Integer = 1 To daysInMonth
                         tblDays.Controls("D" & (I + 7 + dayInWeek - 2)).Text = Format(I, "00")
                         tblDays.Controls("D" & (I + 7 + dayInWeek - 2)).Tag = year & "/" & Format(month, "00") & "/" & Format(I, "00")
-                        tblDays.Controls("D" & (I + 7 + dayInWeek - 2)).Font = _dayFont2
-                        tblDays.Controls("D" & (I + 7 + dayInWeek - 2)).ForeColor = _backColor
+                        tblDays.Controls("D" & (I + 7 + dayInWeek - 2)).Font = _daysFont
+                        tblDays.Controls("D" & (I + 7 + dayInWeek - 2)).ForeColor = _thisMonthDayColor
                     Next
 
                 Else
@@ -126,8 +126,8 @@ Partial Public Class MonthViewCAL
                     For I As Integer = 1 To daysInMonth
                         tblDays.Controls("D" & (I + dayInWeek - 2)).Text = Format(I, "00")
                         tblDays.Controls("D" & (I + dayInWeek - 2)).Tag = year & "/" & Format(month, "00") & "/" & Format(I, "00")
-                        tblDays.Controls("D" & (I + dayInWeek - 2)).Font = _dayFont2
-                        tblDays.Controls("D" & (I + dayInWeek - 2)).ForeColor = _backColor
+                        tblDays.Controls("D" & (I + dayInWeek - 2)).Font = _daysFont
+                        tblDays.Controls("D" & (I + dayInWeek - 2)).ForeColor = _thisMonthDayColor
                     Next
                 End If
             Case WeekDayGregorian.Monday
@@ -137,8 +137,8 @@ Partial Public Class MonthViewCAL
                     For I As Integer = 1 To daysInMonth
                         tblDays.Controls("D" & (I + 7 + dayInWeek - 3)).Text = Format(I, "00")
                         tblDays.Controls("D" & (I + 7 + dayInWeek - 3)).Tag = year & "/" & Format(month, "00") & "/" & Format(I, "00")
-                        tblDays.Controls("D" & (I + 7 + dayInWeek - 3)).Font = _dayFont2
-                        tblDays.Controls("D" & (I + 7 + dayInWeek - 3)).ForeColor = _backColor
+                        tblDays.Controls("D" & (I + 7 + dayInWeek - 3)).Font = _daysFont
+                        tblDays.Controls("D" & (I + 7 + dayInWeek - 3)).ForeColor = _thisMonthDayColor
                     Next
 
                 Else
@@ -146,8 +146,8 @@ Partial Public Class MonthViewCAL
                     For I As Integer = 1 To daysInMonth
                         tblDays.Controls("D" & (I + dayInWeek - 3)).Text = Format(I, "00")
                         tblDays.Controls("D" & (I + dayInWeek - 3)).Tag = year & "/" & Format(month, "00") & "/" & Format(I, "00")
-                        tblDays.Controls("D" & (I + dayInWeek - 3)).Font = _dayFont2
-                        tblDays.Controls("D" & (I + dayInWeek - 3)).ForeColor = _backColor
+                        tblDays.Controls("D" & (I + dayInWeek - 3)).Font = _daysFont
+                        tblDays.Controls("D" & (I + dayInWeek - 3)).ForeColor = _thisMonthDayColor
                     Next
                 End If
             Case WeekDayGregorian.Tuesday
@@ -157,8 +157,8 @@ Partial Public Class MonthViewCAL
                     For I As Integer = 1 To daysInMonth
                         tblDays.Controls("D" & (I + 7 + dayInWeek - 4)).Text = Format(I, "00")
                         tblDays.Controls("D" & (I + 7 + dayInWeek - 4)).Tag = year & "/" & Format(month, "00") & "/" & Format(I, "00")
-                        tblDays.Controls("D" & (I + 7 + dayInWeek - 4)).Font = _dayFont2
-                        tblDays.Controls("D" & (I + 7 + dayInWeek - 4)).ForeColor = _backColor
+                        tblDays.Controls("D" & (I + 7 + dayInWeek - 4)).Font = _daysFont
+                        tblDays.Controls("D" & (I + 7 + dayInWeek - 4)).ForeColor = _thisMonthDayColor
                     Next
 
                 Else
@@ -166,8 +166,8 @@ Partial Public Class MonthViewCAL
                     For I As Integer = 1 To daysInMonth
                         tblDays.Controls("D" & (I + dayInWeek - 4)).Text = Format(I, "00")
                         tblDays.Controls("D" & (I + dayInWeek - 4)).Tag = year & "/" & Format(month, "00") & "/" & Format(I, "00")
-                        tblDays.Controls("D" & (I + dayInWeek - 4)).Font = _dayFont2
-                        tblDays.Controls("D" & (I + dayInWeek - 4)).ForeColor = _backColor
+                        tblDays.Controls("D" & (I + dayInWeek - 4)).Font = _daysFont
+                        tblDays.Controls("D" & (I + dayInWeek - 4)).ForeColor = _thisMonthDayColor
                     Next
                 End If
             Case WeekDayGregorian.Wednesday
@@ -177,8 +177,8 @@ Partial Public Class MonthViewCAL
                     For I As Integer = 1 To daysInMonth
                         tblDays.Controls("D" & (I + 7 + dayInWeek - 5)).Text = Format(I, "00")
                         tblDays.Controls("D" & (I + 7 + dayInWeek - 5)).Tag = year & "/" & Format(month, "00") & "/" & Format(I, "00")
-                        tblDays.Controls("D" & (I + 7 + dayInWeek - 5)).Font = _dayFont2
-                        tblDays.Controls("D" & (I + 7 + dayInWeek - 5)).ForeColor = _backColor
+                        tblDays.Controls("D" & (I + 7 + dayInWeek - 5)).Font = _daysFont
+                        tblDays.Controls("D" & (I + 7 + dayInWeek - 5)).ForeColor = _thisMonthDayColor
                     Next
 
                 Else
@@ -186,8 +186,8 @@ Partial Public Class MonthViewCAL
                     For I As Integer = 1 To daysInMonth
                         tblDays.Controls("D" & (I + dayInWeek - 5)).Text = Format(I, "00")
                         tblDays.Controls("D" & (I + dayInWeek - 5)).Tag = year & "/" & Format(month, "00") & "/" & Format(I, "00")
-                        tblDays.Controls("D" & (I + dayInWeek - 5)).Font = _dayFont2
-                        tblDays.Controls("D" & (I + dayInWeek - 5)).ForeColor = _backColor
+                        tblDays.Controls("D" & (I + dayInWeek - 5)).Font = _daysFont
+                        tblDays.Controls("D" & (I + dayInWeek - 5)).ForeColor = _thisMonthDayColor
                     Next
                 End If
             Case WeekDayGregorian.Thursday
@@ -197,8 +197,8 @@ Partial Public Class MonthViewCAL
                     For I As Integer = 1 To daysInMonth
                         tblDays.Controls("D" & (I + 7 + dayInWeek - 6)).Text = Format(I, "00")
                         tblDays.Controls("D" & (I + 7 + dayInWeek - 6)).Tag = year & "/" & Format(month, "00") & "/" & Format(I, "00")
-                        tblDays.Controls("D" & (I + 7 + dayInWeek - 6)).Font = _dayFont2
-                        tblDays.Controls("D" & (I + 7 + dayInWeek - 6)).ForeColor = _backColor
+                        tblDays.Controls("D" & (I + 7 + dayInWeek - 6)).Font = _daysFont
+                        tblDays.Controls("D" & (I + 7 + dayInWeek - 6)).ForeColor = _thisMonthDayColor
                     Next
 
                 Else
@@ -206,8 +206,8 @@ Partial Public Class MonthViewCAL
                     For I As Integer = 1 To daysInMonth
                         tblDays.Controls("D" & (I + dayInWeek - 6)).Text = Format(I, "00")
                         tblDays.Controls("D" & (I + dayInWeek - 6)).Tag = year & "/" & Format(month, "00") & "/" & Format(I, "00")
-                        tblDays.Controls("D" & (I + dayInWeek - 6)).Font = _dayFont2
-                        tblDays.Controls("D" & (I + dayInWeek - 6)).ForeColor = _backColor
+                        tblDays.Controls("D" & (I + dayInWeek - 6)).Font = _daysFont
+                        tblDays.Controls("D" & (I + dayInWeek - 6)).ForeColor = _thisMonthDayColor
                     Next
                 End If
             Case WeekDayGregorian.Friday
@@ -217,8 +217,8 @@ Partial Public Class MonthViewCAL
                     For I As Integer = 1 To daysInMonth
                         tblDays.Controls("D" & (I + 7 + dayInWeek - 7)).Text = Format(I, "00")
                         tblDays.Controls("D" & (I + 7 + dayInWeek - 7)).Tag = year & "/" & Format(month, "00") & "/" & Format(I, "00")
-                        tblDays.Controls("D" & (I + 7 + dayInWeek - 7)).Font = _dayFont2
-                        tblDays.Controls("D" & (I + 7 + dayInWeek - 7)).ForeColor = _backColor
+                        tblDays.Controls("D" & (I + 7 + dayInWeek - 7)).Font = _daysFont
+                        tblDays.Controls("D" & (I + 7 + dayInWeek - 7)).ForeColor = _thisMonthDayColor
                     Next
 
                 Else
@@ -226,31 +226,31 @@ Partial Public Class MonthViewCAL
                     For I As Integer = 1 To daysInMonth
                         tblDays.Controls("D" & (I + dayInWeek - 7)).Text = Format(I, "00")
                         tblDays.Controls("D" & (I + dayInWeek - 7)).Tag = year & "/" & Format(month, "00") & "/" & Format(I, "00")
-                        tblDays.Controls("D" & (I + dayInWeek - 7)).Font = _dayFont2
-                        tblDays.Controls("D" & (I + dayInWeek - 7)).ForeColor = _backColor
+                        tblDays.Controls("D" & (I + dayInWeek - 7)).Font = _daysFont
+                        tblDays.Controls("D" & (I + dayInWeek - 7)).ForeColor = _thisMonthDayColor
                     Next
                 End If
         End Select
         ' An entirely blank grid ends the method here. That skips neighbour days, holiday colours
         ' and UpdateToday.
-        Dim isIt As Boolean = False
+        Dim anyFilled As Boolean = False
 
         For I As Integer = 1 To 42
             If Not (tblDays.Controls("D" & I).Text = "") Then
-                isIt = True
+                anyFilled = True
                 Exit For
             End If
         Next
 
-        If isIt = False Then Exit Sub
+        If anyFilled = False Then Exit Sub
 
         If ShowPrevMonth = True Then
-            Dim allrowsBeMe As Integer = 0
+            Dim blankCells As Integer = 0
             ' Blanks among the first ten cells are taken as the gap before day 1. The previous
             ' month's last days fill that gap in order.
             For I As Integer = 1 To 10
                 If (tblDays.Controls("D" & I).Text = "") Then
-                    allrowsBeMe = allrowsBeMe + 1
+                    blankCells = blankCells + 1
                 End If
             Next
 
@@ -259,56 +259,56 @@ Partial Public Class MonthViewCAL
             ' reach the day-count calls through implicit conversion.
             v = PrevMonth(year, month, -1).Split("/")
 
-            Dim theDaysInPrevMonth As Integer = 0
+            Dim daysInPrevMonth As Integer = 0
             ' The day count must come from the same calendar the grid is shown in, since month
             ' lengths differ between Gregorian, Hijri and solar.
             If CalenderType = CalendarStyle.Gregorian Then
-                theDaysInPrevMonth = System.DateTime.DaysInMonth(v(0), v(1))
+                daysInPrevMonth = System.DateTime.DaysInMonth(v(0), v(1))
             ElseIf CalenderType = CalendarStyle.Hijri Then
-                theDaysInPrevMonth = _hijriCulture.Calendar.GetDaysInMonth(v(0), v(1))
+                daysInPrevMonth = _hijriCulture.Calendar.GetDaysInMonth(v(0), v(1))
             Else
-                theDaysInPrevMonth = SunCalendar.SunCalendar.DaysInMonth(v(0), v(1))
+                daysInPrevMonth = SunCalendar.SunCalendar.DaysInMonth(v(0), v(1))
             End If
 
-            For I As Integer = 1 To allrowsBeMe
+            For I As Integer = 1 To blankCells
                 ' Example: a 30-day previous month with 3 blanks gives 28, 29, 30 in D1..D3. Text
                 ' here is not zero-padded, but the Tag day is.
-                tblDays.Controls("D" & I).Text = theDaysInPrevMonth - allrowsBeMe + I
-                tblDays.Controls("D" & I).Tag = v(0) & "/" & Format(CInt(v(1)), "00") & "/" & Format(theDaysInPrevMonth - allrowsBeMe + I, "00")
-                tblDays.Controls("D" & I).ForeColor = _foreColor
+                tblDays.Controls("D" & I).Text = daysInPrevMonth - blankCells + I
+                tblDays.Controls("D" & I).Tag = v(0) & "/" & Format(CInt(v(1)), "00") & "/" & Format(daysInPrevMonth - blankCells + I, "00")
+                tblDays.Controls("D" & I).ForeColor = _lastMonthDayColor
                 tblDays.Controls("D" & I).Font = _prevMonthDaysFont
             Next
         End If
         If ShowNextMonth = True Then
-            Dim allrowsBeMe As Integer = 0
+            Dim blankCells As Integer = 0
 
             Dim v() As String
             v = NextMonth(year, month, 1).Split("/")
 
-            Dim theDaysInPrevMonth As Integer = 0
+            Dim daysInNextMonth As Integer = 0
             If CalenderType = CalendarStyle.Gregorian Then
-                theDaysInPrevMonth = System.DateTime.DaysInMonth(v(0), v(1))
+                daysInNextMonth = System.DateTime.DaysInMonth(v(0), v(1))
             ElseIf CalenderType = CalendarStyle.Hijri Then
-                theDaysInPrevMonth = _hijriCulture.Calendar.GetDaysInMonth(v(0), v(1))
+                daysInNextMonth = _hijriCulture.Calendar.GetDaysInMonth(v(0), v(1))
             Else
-                theDaysInPrevMonth = SunCalendar.SunCalendar.DaysInMonth(v(0), v(1))
+                daysInNextMonth = SunCalendar.SunCalendar.DaysInMonth(v(0), v(1))
             End If
 
             ' Blanks are counted only in the last two rows, D29..D42. They are assumed to follow
             ' the month's last day.
             For I As Integer = 42 To 29 Step -1
                 If (tblDays.Controls("D" & I).Text = "") Then
-                    allrowsBeMe = allrowsBeMe + 1
+                    blankCells = blankCells + 1
                 End If
             Next
 
-            For I As Integer = 1 To allrowsBeMe
+            For I As Integer = 1 To blankCells
                 ' Trailing cells get 01, 02 and so on, counted from the end. For example, 5 blanks
                 ' fill D38..D42 with 01..05.
-                tblDays.Controls("D" & (42 - allrowsBeMe + I)).Text = Format(I, "00")
-                tblDays.Controls("D" & (42 - allrowsBeMe + I)).Tag = v(0) & "/" & Format(CInt(v(1)), "00") & "/" & Format(I, "00")
-                tblDays.Controls("D" & (42 - allrowsBeMe + I)).ForeColor = _borderColor
-                tblDays.Controls("D" & (42 - allrowsBeMe + I)).Font = _nextMonthDaysFont
+                tblDays.Controls("D" & (42 - blankCells + I)).Text = Format(I, "00")
+                tblDays.Controls("D" & (42 - blankCells + I)).Tag = v(0) & "/" & Format(CInt(v(1)), "00") & "/" & Format(I, "00")
+                tblDays.Controls("D" & (42 - blankCells + I)).ForeColor = _nextMonthDaysColor
+                tblDays.Controls("D" & (42 - blankCells + I)).Font = _nextMonthDaysFont
             Next
         End If
 
@@ -318,16 +318,16 @@ Partial Public Class MonthViewCAL
             If FirstHoliday >= WeekStartDay Then
                 ' Column is the holiday's distance from the start day plus one. Start value 2 and
                 ' holiday value 7 give column 6, so D6, D13 up to D41.
-                Dim _intDay As Integer = CInt(FirstHoliday - WeekStartDay) + 1
+                Dim column As Integer = CInt(FirstHoliday - WeekStartDay) + 1
                 For I As Integer = 0 To 5
-                    tblDays.Controls("D" & _intDay + (7 * I)).ForeColor = _holidaysColor
+                    tblDays.Controls("D" & column + (7 * I)).ForeColor = _holidaysColor
                 Next
             Else
                 ' This wraps past the end of the week. Start value 2 and holiday value 1 give 7 -
                 ' 2 + 1 + 1 = 7, so D7 up to D42.
-                Dim _intDay As Integer = 7 - WeekStartDay + FirstHoliday + 1
+                Dim column As Integer = 7 - WeekStartDay + FirstHoliday + 1
                 For I As Integer = 0 To 5
-                    tblDays.Controls("D" & _intDay + (7 * I)).ForeColor = _holidaysColor
+                    tblDays.Controls("D" & column + (7 * I)).ForeColor = _holidaysColor
                 Next
             End If
         End If
@@ -335,14 +335,14 @@ Partial Public Class MonthViewCAL
         ' column.
         If Not SecondHoliday = MonthViewCAL.WeekDayGregorian.None Then
             If SecondHoliday >= WeekStartDay Then
-                Dim _intDay As Integer = CInt(SecondHoliday - WeekStartDay) + 1
+                Dim column As Integer = CInt(SecondHoliday - WeekStartDay) + 1
                 For I As Integer = 0 To 5
-                    tblDays.Controls("D" & _intDay + (7 * I)).ForeColor = _holidaysColor
+                    tblDays.Controls("D" & column + (7 * I)).ForeColor = _holidaysColor
                 Next
             Else
-                Dim _intDay As Integer = 7 - WeekStartDay + SecondHoliday + 1
+                Dim column As Integer = 7 - WeekStartDay + SecondHoliday + 1
                 For I As Integer = 0 To 5
-                    tblDays.Controls("D" & _intDay + (7 * I)).ForeColor = _holidaysColor
+                    tblDays.Controls("D" & column + (7 * I)).ForeColor = _holidaysColor
                 Next
             End If
         End If

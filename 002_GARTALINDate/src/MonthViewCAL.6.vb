@@ -5,14 +5,6 @@ Imports GARTALIN.Date.SunCalendar.SunCalendar
 Partial Public Class MonthViewCAL
     Inherits UserControl
 
-#Region " Private Members "
-
-#End Region
-
-#Region " Controls "
-
-#End Region
-
 #Region " Private Methods "
 
     Private Sub UpdateToday() Handles tblDays.SizeChanged
@@ -38,9 +30,9 @@ Partial Public Class MonthViewCAL
             ElseIf TodayMark = TodaySign.Italic Then
                 If tblDays.Controls("D" & J).Tag = DToday.Tag Then
                     Cmd.Image = Nothing
-                    ' The marked font takes its name and size from _dayFont2, so _dayFont2 must be
+                    ' The marked font takes its name and size from _daysFont, so _daysFont must be
                     ' set before tblDays first resizes.
-                    Cmd.Font = New Font(_dayFont2.Name, _dayFont2.Size, FontStyle.Italic)
+                    Cmd.Font = New Font(_daysFont.Name, _daysFont.Size, FontStyle.Italic)
                     Cmd.ColorFillSolid = TodayBackColor
                 Else
                     Cmd.Image = Nothing
@@ -49,7 +41,7 @@ Partial Public Class MonthViewCAL
             ElseIf TodayMark = TodaySign.Bold Then
                 If tblDays.Controls("D" & J).Tag = DToday.Tag Then
                     Cmd.Image = Nothing
-                    Cmd.Font = New Font(_dayFont2.Name, _dayFont2.Size, FontStyle.Bold)
+                    Cmd.Font = New Font(_daysFont.Name, _daysFont.Size, FontStyle.Bold)
                     Cmd.ColorFillSolid = TodayBackColor
                 Else
                     Cmd.Image = Nothing
@@ -58,7 +50,7 @@ Partial Public Class MonthViewCAL
             ElseIf TodayMark = TodaySign.Bold_Italic Then
                 If tblDays.Controls("D" & J).Tag = DToday.Tag Then
                     Cmd.Image = Nothing
-                    Cmd.Font = New Font(_dayFont2.Name, _dayFont2.Size, FontStyle.Bold Or FontStyle.Italic)
+                    Cmd.Font = New Font(_daysFont.Name, _daysFont.Size, FontStyle.Bold Or FontStyle.Italic)
                     Cmd.ColorFillSolid = TodayBackColor
                 Else
                     Cmd.Image = Nothing
@@ -67,7 +59,7 @@ Partial Public Class MonthViewCAL
             ElseIf TodayMark = TodaySign.Underline Then
                 If tblDays.Controls("D" & J).Tag = DToday.Tag Then
                     Cmd.Image = Nothing
-                    Cmd.Font = New Font(_dayFont2.Name, _dayFont2.Size, FontStyle.Underline)
+                    Cmd.Font = New Font(_daysFont.Name, _daysFont.Size, FontStyle.Underline)
                     Cmd.ColorFillSolid = TodayBackColor
                 Else
                     Cmd.Image = Nothing
@@ -91,37 +83,37 @@ Partial Public Class MonthViewCAL
     ''' CalenderType.
     ''' </summary>
     Private Sub GetToday()
-        _cachedDayOffset = 0
+        _monthStep = 0
         ' Each calendar keeps its shown year and month: the formatted strings convert implicitly
         ' to Integer.
-        _dayIndex = Now.ToString("MM", _gregorianCulture.DateTimeFormat)
-        ' _dayOffset shifts only the Hijri values. The Gregorian and Persian values always use the
-        ' unshifted Now.
-        _hijriMonth = Now.AddDays(_dayOffset).ToString("MM", _hijriCulture.DateTimeFormat)
-        _columnCount = _persianCalendar.GetMonth(Now)
-        _gregorianMonth = Now.ToString("yyyy", _gregorianCulture.DateTimeFormat)
-        _firstDayOfWeek = Now.AddDays(_dayOffset).ToString("yyyy", _hijriCulture.DateTimeFormat)
+        _gregorianMonth = Now.ToString("MM", _gregorianCulture.DateTimeFormat)
+        ' _hijriCorrection shifts only the Hijri values. The Gregorian and Persian values always use
+        ' the unshifted Now.
+        _hijriMonth = Now.AddDays(_hijriCorrection).ToString("MM", _hijriCulture.DateTimeFormat)
+        _jalaliMonth = _persianCalendar.GetMonth(Now)
+        _gregorianYear = Now.ToString("yyyy", _gregorianCulture.DateTimeFormat)
+        _hijriYear = Now.AddDays(_hijriCorrection).ToString("yyyy", _hijriCulture.DateTimeFormat)
         _jalaliYear = _persianCalendar.GetYear(Now)
         ' Each style passes its own year and then month. Any other CalenderType leaves the view as
         ' it was.
         Select Case CalenderType
             Case CalendarStyle.Gregorian
-                RefreshCalendar(_gregorianMonth, _dayIndex)
+                RefreshCalendar(_gregorianYear, _gregorianMonth)
             Case CalendarStyle.Hijri
-                RefreshCalendar(_firstDayOfWeek, _hijriMonth)
+                RefreshCalendar(_hijriYear, _hijriMonth)
             Case CalendarStyle.Jalali
-                RefreshCalendar(_jalaliYear, _columnCount)
+                RefreshCalendar(_jalaliYear, _jalaliMonth)
         End Select
     End Sub
 
     ''' <summary>
-    ''' Fills the conversion bar for SelectedDay. The button for the active calendar is hidden and
+    ''' Fills the conversion bar for selectedDay. The button for the active calendar is hidden and
     ''' the other two show the same day in their calendars.
     ''' </summary>
-    Private Sub UpdateToday(ByVal SelectedDay As DateTime)
+    Private Sub FillConversionButtons(ByVal selectedDay As DateTime)
         Select Case CalenderType
             Case (CalendarStyle.Gregorian)
-                qDate = SelectedDay
+                qDate = selectedDay
                 btnGreg.Visible = False
                 HijriButton.Visible = True
                 btnJalali.Visible = True
@@ -130,27 +122,26 @@ Partial Public Class MonthViewCAL
                 Me.tblConversions.ColumnStyles(1).Width = 0
                 Me.tblConversions.ColumnStyles(2).Width = 50
                 Me.tblConversions.ColumnStyles(3).Width = 50
-                Dim A As String = SelectedDay.ToString("yyyyMMdd", _gregorianCulture)
                 ' Builds a zero-padded yyyy/MM/dd string for the Shamsi helpers, so month 3
                 ' becomes "03".
-                Dim Fars As String = _persianCalendar.GetYear(SelectedDay) & "/" & Format(_persianCalendar.GetMonth(SelectedDay), "00") & "/" & Format(_persianCalendar.GetDayOfMonth(SelectedDay), "00")
-                btnGreg.Text = SelectedDay.ToString("dddd", _gregorianCulture.DateTimeFormat) & [Environment].NewLine & SelectedDay.ToString("yyyyMMdd", _gregorianCulture.DateTimeFormat) & [Environment].NewLine
+                Dim jalaliDate As String = _persianCalendar.GetYear(selectedDay) & "/" & Format(_persianCalendar.GetMonth(selectedDay), "00") & "/" & Format(_persianCalendar.GetDayOfMonth(selectedDay), "00")
+                btnGreg.Text = selectedDay.ToString("dddd", _gregorianCulture.DateTimeFormat) & [Environment].NewLine & selectedDay.ToString("yyyyMMdd", _gregorianCulture.DateTimeFormat) & [Environment].NewLine
                 ' The weekday comes from the unshifted date, while the day number and full date
-                ' are shifted by _dayOffset.
-                HijriButton.Text = SelectedDay.ToString("ddd", _hijriCulture.DateTimeFormat) & SelectedDay.AddDays(_dayOffset).ToString("dd", _hijriCulture.DateTimeFormat) & [Environment].NewLine & SelectedDay.AddDays(_dayOffset).ToString("yyyyMMdd", _hijriCulture.DateTimeFormat) & [Environment].NewLine
-                btnJalali.Text = ShamsiWeekDay(Fars) & " " & ShamsiDay(Fars) & " " & ShamsiMonthName(Fars) & " " & ShamsiYear(Fars) & [Environment].NewLine & Fars & [Environment].NewLine
+                ' are shifted by _hijriCorrection.
+                HijriButton.Text = selectedDay.ToString("ddd", _hijriCulture.DateTimeFormat) & selectedDay.AddDays(_hijriCorrection).ToString("dd", _hijriCulture.DateTimeFormat) & [Environment].NewLine & selectedDay.AddDays(_hijriCorrection).ToString("yyyyMMdd", _hijriCulture.DateTimeFormat) & [Environment].NewLine
+                btnJalali.Text = ShamsiWeekDay(jalaliDate) & " " & ShamsiDay(jalaliDate) & " " & ShamsiMonthName(jalaliDate) & " " & ShamsiYear(jalaliDate) & [Environment].NewLine & jalaliDate & [Environment].NewLine
             Case (CalendarStyle.Hijri)
-                qDate = SelectedDay
+                qDate = selectedDay
                 HijriButton.Visible = False
                 btnGreg.Visible = True
                 btnJalali.Visible = True
                 Me.tblConversions.ColumnStyles(1).Width = 50
                 Me.tblConversions.ColumnStyles(2).Width = 0
                 Me.tblConversions.ColumnStyles(3).Width = 50
-                Dim H As String = _persianCalendar.GetYear(SelectedDay) & "/" & Format(_persianCalendar.GetMonth(SelectedDay), "00") & "/" & Format(_persianCalendar.GetDayOfMonth(SelectedDay), "00")
-                btnGreg.Text = SelectedDay.ToString("dddd", _gregorianCulture.DateTimeFormat) & [Environment].NewLine & SelectedDay.ToString("yyyyMMdd", _gregorianCulture.DateTimeFormat) & [Environment].NewLine
-                HijriButton.Text = SelectedDay.ToString("dddd", _hijriCulture.DateTimeFormat) & [Environment].NewLine & SelectedDay.ToString("yyyyMMdd", _hijriCulture.DateTimeFormat) & [Environment].NewLine
-                btnJalali.Text = ShamsiWeekDay(H) & " " & ShamsiDay(H) & " " & ShamsiMonthName(H) & " " & ShamsiYear(H) & [Environment].NewLine & H & [Environment].NewLine
+                Dim jalaliDate As String = _persianCalendar.GetYear(selectedDay) & "/" & Format(_persianCalendar.GetMonth(selectedDay), "00") & "/" & Format(_persianCalendar.GetDayOfMonth(selectedDay), "00")
+                btnGreg.Text = selectedDay.ToString("dddd", _gregorianCulture.DateTimeFormat) & [Environment].NewLine & selectedDay.ToString("yyyyMMdd", _gregorianCulture.DateTimeFormat) & [Environment].NewLine
+                HijriButton.Text = selectedDay.ToString("dddd", _hijriCulture.DateTimeFormat) & [Environment].NewLine & selectedDay.ToString("yyyyMMdd", _hijriCulture.DateTimeFormat) & [Environment].NewLine
+                btnJalali.Text = ShamsiWeekDay(jalaliDate) & " " & ShamsiDay(jalaliDate) & " " & ShamsiMonthName(jalaliDate) & " " & ShamsiYear(jalaliDate) & [Environment].NewLine & jalaliDate & [Environment].NewLine
             Case Else
                 btnJalali.Visible = False
                 btnGreg.Visible = True
@@ -158,13 +149,11 @@ Partial Public Class MonthViewCAL
                 Me.tblConversions.ColumnStyles(1).Width = 50
                 Me.tblConversions.ColumnStyles(2).Width = 50
                 Me.tblConversions.ColumnStyles(3).Width = 0
-                Dim Faaars As String = SelectedDay.Year & "/" & Format(SelectedDay.Month, "00") & "/" & Format(SelectedDay.Day, "00")
-                Dim A As New Globalization.GregorianCalendar
-                Dim GreFormatedDate As String = SelectedDay.Year & "/" & Format(SelectedDay.Month, "00") & "/" & Format(SelectedDay.Day, "00")
-                ' In Jalali mode, SelectedDay's Year, Month and Day are read as Jalali parts and
+                Dim GreFormatedDate As String = selectedDay.Year & "/" & Format(selectedDay.Month, "00") & "/" & Format(selectedDay.Day, "00")
+                ' In Jalali mode, selectedDay's Year, Month and Day are read as Jalali parts and
                 ' converted to a Gregorian date. qDate receives that Gregorian result.
                 Dim GregDate As Date = Shamsi2Miladi(GreFormatedDate)
-                HijriButton.Text = GregDate.ToString("ddd", _hijriCulture.DateTimeFormat) & GregDate.AddDays(_dayOffset).ToString("dd", _hijriCulture.DateTimeFormat) & [Environment].NewLine & GregDate.AddDays(_dayOffset).ToString("yyyyMMdd", _hijriCulture.DateTimeFormat) & [Environment].NewLine
+                HijriButton.Text = GregDate.ToString("ddd", _hijriCulture.DateTimeFormat) & GregDate.AddDays(_hijriCorrection).ToString("dd", _hijriCulture.DateTimeFormat) & [Environment].NewLine & GregDate.AddDays(_hijriCorrection).ToString("yyyyMMdd", _hijriCulture.DateTimeFormat) & [Environment].NewLine
                 btnGreg.Text = GregDate.ToString("dddd", _gregorianCulture.DateTimeFormat) & [Environment].NewLine & GregDate.ToString("yyyyMMdd", _gregorianCulture.DateTimeFormat) & [Environment].NewLine
                 qDate = GregDate
         End Select

@@ -5,13 +5,13 @@ Partial Public Class MonthViewCAL
     Inherits System.Windows.Forms.UserControl
 
     ''' <summary>
-    ''' Shows the buttons for the two calendars other than s, sizes their columns and fills
-    ''' their long date texts. Any s other than Gregorian or Hijri takes the Jalali branch. It
+    ''' Shows the buttons for the two calendars other than style, sizes their columns and fills
+    ''' their long date texts. Any style other than Gregorian or Hijri takes the Jalali branch. It
     ''' always returns Nothing and is called only for these side effects.
     ''' </summary>
-    Private Function FormatDateForStyle(ByVal e As DateTime, ByVal s As CalendarStyle)
+    Private Function FormatDateForStyle(ByVal selectedDay As DateTime, ByVal style As CalendarStyle)
 
-        If s = CalendarStyle.Gregorian Then
+        If style = CalendarStyle.Gregorian Then
 
             btnGreg.Visible = False
             HijriButton.Visible = True
@@ -24,19 +24,12 @@ Partial Public Class MonthViewCAL
             tblConversions.ColumnStyles(2).Width = 50
             tblConversions.ColumnStyles(3).Width = 50
 
-            Dim mydate As String = e.ToString(sysDateFormat, _gregorianCulture)
-            ' The month and day are padded to two digits with "00", so month 3 becomes "03".
-            ' The year is not padded.
-            Dim FaDate As String = _persianCalendar.GetYear(e) & "/" & _
-                                   Format(_persianCalendar.GetMonth(e), "00") & "/" & _
-                                   Format(_persianCalendar.GetDayOfMonth(e), "00")
-
             ' The quoted parts of the pattern are literal text: a comma and space after the
             ' weekday, and a space after the day number. The same date in sysDateFormat
             ' follows in parentheses.
-            btnGreg.Text = e.ToString("dddd', 'dd' 'MMMM yyyy", _gregorianCulture.DateTimeFormat) & " (" & e.ToString(sysDateFormat, _gregorianCulture.DateTimeFormat) & ")"
+            btnGreg.Text = selectedDay.ToString("dddd', 'dd' 'MMMM yyyy", _gregorianCulture.DateTimeFormat) & " (" & selectedDay.ToString(sysDateFormat, _gregorianCulture.DateTimeFormat) & ")"
 
-        ElseIf s = CalendarStyle.Hijri Then
+        ElseIf style = CalendarStyle.Hijri Then
 
             HijriButton.Visible = False
             btnGreg.Visible = True
@@ -46,14 +39,10 @@ Partial Public Class MonthViewCAL
             tblConversions.ColumnStyles(2).Width = 0
             tblConversions.ColumnStyles(3).Width = 50
 
-            Dim FaDate As String = _persianCalendar.GetYear(e) & "/" & _
-                                   Format(_persianCalendar.GetMonth(e), "00") & "/" & _
-                                   Format(_persianCalendar.GetDayOfMonth(e), "00")
-
-            btnGreg.Text = e.ToString("dddd', 'dd' 'MMMM yyyy", _gregorianCulture.DateTimeFormat) & " (" & e.ToString(sysDateFormat, _gregorianCulture.DateTimeFormat) & ")"
+            btnGreg.Text = selectedDay.ToString("dddd', 'dd' 'MMMM yyyy", _gregorianCulture.DateTimeFormat) & " (" & selectedDay.ToString(sysDateFormat, _gregorianCulture.DateTimeFormat) & ")"
             ' This is formatted through _hijriCulture's DateTimeFormat, so its names and
             ' numbers come from that culture's calendar, not from the Gregorian one.
-            HijriButton.Text = e.ToString("dddd', 'dd' 'MMMM yyyy", _hijriCulture.DateTimeFormat) & " (" & e.ToString(sysDateFormat, _hijriCulture.DateTimeFormat) & ")"
+            HijriButton.Text = selectedDay.ToString("dddd', 'dd' 'MMMM yyyy", _hijriCulture.DateTimeFormat) & " (" & selectedDay.ToString(sysDateFormat, _hijriCulture.DateTimeFormat) & ")"
 
         Else
 
@@ -65,22 +54,18 @@ Partial Public Class MonthViewCAL
             tblConversions.ColumnStyles(2).Width = 50
             tblConversions.ColumnStyles(3).Width = 0
 
-            Dim mydate As String = e.Year & "/" & Format(e.Month, "00") & "/" & Format(e.Day, "00")
-            Dim gCal As New System.Globalization.GregorianCalendar
 
-            Dim FaDate As String = _persianCalendar.GetYear(e) & "/" & _
-                                   Format(_persianCalendar.GetMonth(e), "00") & "/" & _
-                                   Format(_persianCalendar.GetDayOfMonth(e), "00")
+            Dim FaDate As String = _persianCalendar.GetYear(selectedDay) & "/" & _
+                                   Format(_persianCalendar.GetMonth(selectedDay), "00") & "/" & _
+                                   Format(_persianCalendar.GetDayOfMonth(selectedDay), "00")
             Dim MiDateTime As DateTime = SunCalendar.SunCalendar.Shamsi2Miladi(FaDate)
 
-            ' FaDate holds the Persian calendar's year, month and day of e. The SunCalendar helpers
-            ' then turn this text into the weekday, month name and year shown on the button.
-            Dim FADay As String = FaDate
-
-            btnJalali.Text = SunCalendar.SunCalendar.ShamsiWeekDay(FADay) & " " &
-                             SunCalendar.SunCalendar.ShamsiDay(FADay) & " " &
-                             SunCalendar.SunCalendar.ShamsiMonthName(FADay) & " " &
-                             SunCalendar.SunCalendar.ShamsiYear(FADay) & " (" & FADay & ")"
+            ' FaDate holds the Persian calendar's year, month and day of selectedDay. The SunCalendar
+            ' helpers then turn this text into the weekday, month name and year shown on the button.
+            btnJalali.Text = SunCalendar.SunCalendar.ShamsiWeekDay(FaDate) & " " &
+                             SunCalendar.SunCalendar.ShamsiDay(FaDate) & " " &
+                             SunCalendar.SunCalendar.ShamsiMonthName(FaDate) & " " &
+                             SunCalendar.SunCalendar.ShamsiYear(FaDate) & " (" & FaDate & ")"
 
         End If
 
@@ -90,11 +75,11 @@ Partial Public Class MonthViewCAL
 
     ''' <summary>
     ''' Does the same button and column layout as FormatDateForStyle, and returns the selected
-    ''' date as text in the calendar given by s.
+    ''' date as text in the calendar given by style.
     ''' </summary>
-    Private Function FormatSelectedDate(ByVal e As DateTime, ByVal s As CalendarStyle)
+    Private Function FormatSelectedDate(ByVal selectedDay As DateTime, ByVal style As CalendarStyle)
 
-        If s = CalendarStyle.Gregorian Then
+        If style = CalendarStyle.Gregorian Then
 
             btnGreg.Visible = False
             HijriButton.Visible = True
@@ -104,14 +89,9 @@ Partial Public Class MonthViewCAL
             tblConversions.ColumnStyles(2).Width = 50
             tblConversions.ColumnStyles(3).Width = 50
 
-            Dim mydate As String = e.ToString(sysDateFormat, _gregorianCulture)
-            Dim FaDate As String = _persianCalendar.GetYear(e) & "/" & _
-                                   Format(_persianCalendar.GetMonth(e), "00") & "/" & _
-                                   Format(_persianCalendar.GetDayOfMonth(e), "00")
+            Return selectedDay.ToString(sysDateFormat, _gregorianCulture.DateTimeFormat)
 
-            Return e.ToString(sysDateFormat, _gregorianCulture.DateTimeFormat)
-
-        ElseIf s = CalendarStyle.Hijri Then
+        ElseIf style = CalendarStyle.Hijri Then
 
             HijriButton.Visible = False
             btnGreg.Visible = True
@@ -121,11 +101,7 @@ Partial Public Class MonthViewCAL
             tblConversions.ColumnStyles(2).Width = 0
             tblConversions.ColumnStyles(3).Width = 50
 
-            Dim FaDate As String = _persianCalendar.GetYear(e) & "/" & _
-                                   Format(_persianCalendar.GetMonth(e), "00") & "/" & _
-                                   Format(_persianCalendar.GetDayOfMonth(e), "00")
-
-            Return e.ToString(sysDateFormat, _hijriCulture.DateTimeFormat)
+            Return selectedDay.ToString(sysDateFormat, _hijriCulture.DateTimeFormat)
 
         Else
 
@@ -137,21 +113,16 @@ Partial Public Class MonthViewCAL
             tblConversions.ColumnStyles(2).Width = 50
             tblConversions.ColumnStyles(3).Width = 0
 
-            Dim EnDate As String = e.Year & "/" & Format(e.Month, "00") & "/" & Format(e.Day, "00")
 
-            Dim gCal As New System.Globalization.GregorianCalendar
-
-            Dim FaDate As String = _persianCalendar.GetYear(e) & "/" & _
-                                   Format(_persianCalendar.GetMonth(e), "00") & "/" & _
-                                   Format(_persianCalendar.GetDayOfMonth(e), "00")
+            Dim FaDate As String = _persianCalendar.GetYear(selectedDay) & "/" & _
+                                   Format(_persianCalendar.GetMonth(selectedDay), "00") & "/" & _
+                                   Format(_persianCalendar.GetDayOfMonth(selectedDay), "00")
 
             Dim MiDateTime As DateTime = SunCalendar.SunCalendar.Shamsi2Miladi(FaDate)
 
-            Dim FADay As String = FaDate
-
             ' Jalali text is always year/MM/dd from PersianCalendar, whatever sysDateFormat
             ' is.
-            Return FADay
+            Return FaDate
 
         End If
 

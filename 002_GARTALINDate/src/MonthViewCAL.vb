@@ -13,28 +13,28 @@ Partial Class MonthViewCAL
         _persianCalendar = New System.Globalization.PersianCalendar()
 
         _titleFont = New Font("Segoe UI", 9.25!, FontStyle.Bold)
-        _dayFont = New Font("Segoe UI", 9.25!)
-        _dayFont2 = New Font("Segoe UI", 9.25!)
+        _subtitleFont = New Font("Segoe UI", 9.25!)
+        _daysFont = New Font("Segoe UI", 9.25!)
         _prevMonthDaysFont = New Font("Segoe UI", 8.25!)
         _nextMonthDaysFont = New Font("Segoe UI", 8.25!)
-        _yearFont = New Font("Segoe UI", 9.25!)
-        _buttonFont = New Font("Segoe UI", 8.25!)
-        _backColor = Color.Black
-        _foreColor = Color.Gray
-        _borderColor = Color.Gray
+        _monthNameFont = New Font("Segoe UI", 9.25!)
+        _optionButtonFont = New Font("Segoe UI", 8.25!)
+        _thisMonthDayColor = Color.Black
+        _lastMonthDayColor = Color.Gray
+        _nextMonthDaysColor = Color.Gray
         _holidaysColor = Color.Red
-        _selectionColor = Color.Silver
+        _calendarBorderColor = Color.Silver
         _todayBackColor = Color.LightSkyBlue
         _daysBackColor = Color.White
         _daysTitleBackColor = Color.Gainsboro
 
-        _firstWeekDay = WeekDayGregorian.Saturday
-        _weekStartDay = WeekDayGregorian.Friday
-        _weekEndDay = WeekDayGregorian.None
+        _weekStartDay = WeekDayGregorian.Saturday
+        _firstHoliday = WeekDayGregorian.Friday
+        _secondHoliday = WeekDayGregorian.None
         _dayType = DayType.Local
         _todayMark = TodaySign.Bold
-        _showHolidays = True
-        _showEvents = True
+        _showPrevMonth = True
+        _showNextMonth = True
     End Sub
 
     ''' <summary>The date pattern of the current culture, shown beside the long dates.</summary>
@@ -48,7 +48,7 @@ Partial Class MonthViewCAL
     ''' The weekday number, 1 for Saturday to 7 for Friday as in WeekDayGregorian, of an abbreviated
     ''' day name in the current culture or one of the three calendars' cultures; -1 if none knows it.
     ''' </summary>
-    Private Function Dayodd(ByVal dayName As String) As Integer
+    Private Function WeekdayNumber(ByVal dayName As String) As Integer
         For Each culture In {System.Globalization.CultureInfo.CurrentCulture, _gregorianCulture, _hijriCulture, _jalaliCulture}
             Dim index As Integer = Array.IndexOf(culture.DateTimeFormat.AbbreviatedDayNames, dayName)
             If index >= 0 Then Return (index + 1) Mod 7 + 1

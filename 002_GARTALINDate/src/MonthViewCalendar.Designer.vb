@@ -952,39 +952,39 @@ Partial Class MonthViewCAL
     Private _hijriCulture As System.Globalization.CultureInfo
     Private _jalaliCulture As System.Globalization.CultureInfo
     Private _persianCalendar As System.Globalization.PersianCalendar
-    Private _cachedDayOffset As Integer
-    Private _dayIndex As Integer
-    Private _hijriMonth As Integer
-    Private _columnCount As Integer
+    Private _monthStep As Integer
     Private _gregorianMonth As Integer
-    Private _firstDayOfWeek As Integer
+    Private _hijriMonth As Integer
+    Private _jalaliMonth As Integer
+    Private _gregorianYear As Integer
+    Private _hijriYear As Integer
     Private _jalaliYear As Integer
-    Private _selectionColor As System.Drawing.Color
+    Private _calendarBorderColor As System.Drawing.Color
     Private _selectedDate As Date
     Private _titleMode As TitleMode
     Private _titleFont As System.Drawing.Font
-    Private _dayFont As System.Drawing.Font
-    Private _dayFont2 As System.Drawing.Font
+    Private _subtitleFont As System.Drawing.Font
+    Private _daysFont As System.Drawing.Font
     Private _monthFont As System.Drawing.Font
     Private _weekDayFont As System.Drawing.Font
-    Private _yearFont As System.Drawing.Font
-    Private _buttonFont As System.Drawing.Font
-    Private _backColor As System.Drawing.Color
-    Private _foreColor As System.Drawing.Color
-    Private _borderColor As System.Drawing.Color
+    Private _monthNameFont As System.Drawing.Font
+    Private _optionButtonFont As System.Drawing.Font
+    Private _thisMonthDayColor As System.Drawing.Color
+    Private _lastMonthDayColor As System.Drawing.Color
+    Private _nextMonthDaysColor As System.Drawing.Color
     Private _titleColor As System.Drawing.Color
     Private _calendarStyle As CalendarStyle
-    Private _showHolidays As Boolean
-    Private _showEvents As Boolean
-    Private _firstWeekDay As WeekDayGregorian
-    Private _dayType As DayType
+    Private _showPrevMonth As Boolean
+    Private _showNextMonth As Boolean
     Private _weekStartDay As WeekDayGregorian
-    Private _weekEndDay As WeekDayGregorian
+    Private _dayType As DayType
+    Private _firstHoliday As WeekDayGregorian
+    Private _secondHoliday As WeekDayGregorian
     Private _conversionsExpanded As Boolean
     Private _eventsExpanded As Boolean
     Private _viewMode As ViewMode
-    Private _dayOffset As Integer
-    Private _caption As String
+    Private _hijriCorrection As Integer
+    Private _selectedDateText As String
     Private _todayMark As TodaySign
     Private _todayBackColor As System.Drawing.Color
     Private _daysBackColor As System.Drawing.Color
