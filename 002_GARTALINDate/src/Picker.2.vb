@@ -3,9 +3,6 @@ Imports GARTALIN.Windows.Forms
 Partial Public Class Picker
     Inherits UserControl
 
-#Disable Warning IDE1006 ' 命名样式
-#Enable Warning IDE1006 ' 命名样式
-
     ''' <summary>
     ''' Sets up the cultures and the default fonts, colours and options, then shows today's month.
     ''' </summary>
@@ -13,27 +10,27 @@ Partial Public Class Picker
         InitializeComponent()
         _gregorianCulture = New Globalization.CultureInfo("en-US")
         _hijriCulture = New Globalization.CultureInfo("ar-SA")
-        _formatCulture = New Globalization.CultureInfo("fa-IR")
+        _jalaliCulture = New Globalization.CultureInfo("fa-IR")
         _persianCalendar = New Globalization.PersianCalendar()
 
         _titleFont = New Font("Segoe UI", 9.25!, FontStyle.Bold)
-        _dayFont = New Font("Segoe UI", 9.25!)
+        _subtitleFont = New Font("Segoe UI", 9.25!)
         _daysFont = New Font("Segoe UI", 9.25!)
         _prevMonthDaysFont = New Font("Segoe UI", 8.25!)
-        _holidayFont = New Font("Segoe UI", 8.25!)
+        _nextMonthDaysFont = New Font("Segoe UI", 8.25!)
         _monthNameFont = New Font("Segoe UI", 9.25!)
         _thisMonthDayColor = Color.Black
         _lastMonthDayColor = Color.Gray
         _nextMonthDaysColor = Color.Gray
         _holidayColor = Color.Red
-        _titleAlignment = ContentAlignment.MiddleCenter
+        _textAlignment = ContentAlignment.MiddleCenter
 
-        _firstDayOfWeek = WeekDayGregorian.Saturday
+        _weekStartDay = WeekDayGregorian.Saturday
         _firstHoliday = WeekDayGregorian.Friday
         _secondHoliday = WeekDayGregorian.None
         _dayKind = DayType.Local
         _showPrevMonth = True
-        _showGregorianDates = True
+        _showNextMonth = True
 
         ApplyFonts()
         UpdateDayNames()
@@ -46,7 +43,7 @@ Partial Public Class Picker
     ''' shows the active calendar's month.
     ''' </summary>
     Private Sub RefreshDates()
-        Dim hijriToday As Date = Date.Today.AddDays(_dayIndex)
+        Dim hijriToday As Date = Date.Today.AddDays(_hijriCorrection)
         _gregorianYear = Date.Today.Year
         _gregorianMonth = Date.Today.Month
         _hijriYear = _hijriCulture.Calendar.GetYear(hijriToday)
@@ -84,7 +81,7 @@ Partial Public Class Picker
             _hijriYear = year
             _hijriMonth = month
             ' The cells carry the Hijri dates moved by HijriCorrection, so their weekdays move back.
-            first = New Date(year, month, 1, _hijriCulture.Calendar).AddDays(-_dayIndex)
+            first = New Date(year, month, 1, _hijriCulture.Calendar).AddDays(-_hijriCorrection)
             days = _hijriCulture.Calendar.GetDaysInMonth(year, month)
             DMonth.Text = CType(month, HijriMonth).ToString() & " " & year
         Else
@@ -110,7 +107,7 @@ Partial Public Class Picker
     ''' </summary>
     Private Sub UpdateDayNames()
         Dim kind As DayType = If(DayViewType = DayType.Local, CType(CalenderType, DayType), DayViewType)
-        Dim culture = If(kind = DayType.Hijri, _hijriCulture, If(kind = DayType.Jalali, _formatCulture, _gregorianCulture))
+        Dim culture = If(kind = DayType.Hijri, _hijriCulture, If(kind = DayType.Jalali, _jalaliCulture, _gregorianCulture))
         Dim headers = {WeekdayHeader1, WeekdayHeader2, WeekdayHeader3, WeekdayHeader4, WeekdayHeader5, WeekdayHeader6, WeekdayHeader7}
         For i As Integer = 0 To 6
             Dim day As Integer = (CInt(WeekStartDay) - 1 + i) Mod 7 + 1
@@ -144,8 +141,8 @@ Partial Public Class Picker
             DToday.Text = Date.Now.ToString("dddd , dd MMMM yyyy", _gregorianCulture)
             DToday.Tag = Date.Now.ToString("yyyy/MM/dd", _gregorianCulture)
         ElseIf CalenderType = CalendarStyle.Hijri Then
-            DToday.Text = Hijri.Dates.HDateNowLong(_dayIndex)
-            DToday.Tag = Hijri.Dates.HDateNow(_dayIndex)
+            DToday.Text = Hijri.Dates.HDateNowLong(_hijriCorrection)
+            DToday.Tag = Hijri.Dates.HDateNow(_hijriCorrection)
         Else
             Dim today As String = _persianCalendar.GetYear(Date.Today) & "/" & Format(_persianCalendar.GetMonth(Date.Today), "00") & "/" & Format(_persianCalendar.GetDayOfMonth(Date.Today), "00")
             DToday.Text = SunCalendar.SunCalendar.ShamsiWeekDay(today) & " " & SunCalendar.SunCalendar.ShamsiDay(today) & " " & SunCalendar.SunCalendar.ShamsiMonthName(today) & " " & SunCalendar.SunCalendar.ShamsiYear(today)

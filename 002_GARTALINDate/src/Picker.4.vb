@@ -6,13 +6,12 @@ Partial Public Class Picker
     Public Event DayClick As DayClickEventHandler
 
     ''' <summary>
-    ''' Handles the 42 day cells. e is the clicked button and its Tag is read late-bound. Each
+    ''' Handles the 42 day cells. sender is the clicked button and its Tag is read late-bound. Each
     ''' cell's Tag holds its full date in the active calendar, as FillDayCells writes it.
     ''' </summary>
-    Private Sub ConfirmSelection(ByVal e As System.Object, ByVal s As System.EventArgs) Handles DM1.Click, DM2.Click, DM3.Click, DM4.Click, DM5.Click, DM6.Click, DM7.Click, DM8.Click, DM9.Click, DM10.Click, DM11.Click, DM12.Click, DM13.Click, DM14.Click, DM15.Click, DM16.Click, DM17.Click, DM18.Click, DM19.Click, DM20.Click, DM21.Click, DM22.Click, DM23.Click, DM24.Click, DM25.Click, DM26.Click, DM27.Click, DM28.Click, DM29.Click, DM30.Click, DM31.Click, DM32.Click, DM33.Click, DM34.Click, DM35.Click, DM36.Click, DM37.Click, DM38.Click, DM39.Click, DM40.Click, DM41.Click, DM42.Click
-        '0.1pro: set selected day
-        Dim D As String = e.Tag
-        _dateFormat = D
+    Private Sub ConfirmSelection(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DM1.Click, DM2.Click, DM3.Click, DM4.Click, DM5.Click, DM6.Click, DM7.Click, DM8.Click, DM9.Click, DM10.Click, DM11.Click, DM12.Click, DM13.Click, DM14.Click, DM15.Click, DM16.Click, DM17.Click, DM18.Click, DM19.Click, DM20.Click, DM21.Click, DM22.Click, DM23.Click, DM24.Click, DM25.Click, DM26.Click, DM27.Click, DM28.Click, DM29.Click, DM30.Click, DM31.Click, DM32.Click, DM33.Click, DM34.Click, DM35.Click, DM36.Click, DM37.Click, DM38.Click, DM39.Click, DM40.Click, DM41.Click, DM42.Click
+        Dim D As String = sender.Tag
+        _selectedDate = D
         Dim DD As Date
         Dim P As Popup
         If CalenderType = CalendarStyle.Gregorian Then
@@ -24,10 +23,10 @@ Partial Public Class Picker
             ' FormatException.
             DD = Date.ParseExact(D, "yyyy/M/d", _hijriCulture)
 
-            ' Shifts the parsed Hijri date back by _dayIndex days, so a _dayIndex of 1 yields the
-            ' Gregorian day before the one parsed. The Gregorian and Persian branches apply no
-            ' such shift.
-            DD = DD.AddDays(-1 * _dayIndex)
+            ' Shifts the parsed Hijri date back by _hijriCorrection days, so a _hijriCorrection of 1
+            ' yields the Gregorian day before the one parsed. The Gregorian and Persian branches apply
+            ' no such shift.
+            DD = DD.AddDays(-1 * _hijriCorrection)
 
         Else
             Dim SK1() As String = SunCalendar.SunCalendar.Shamsi2Miladi(D).Split("/")
@@ -36,7 +35,7 @@ Partial Public Class Picker
 
         End If
         _displayedDate = DD
-        RaiseEvent DayClick(e, s)
+        RaiseEvent DayClick(sender, e)
         ' Parent must be the hosting Popup. _displayedDate is set first, so GregDate already holds
         ' the choice once the popup closes.
         P = Parent
@@ -52,9 +51,6 @@ Partial Public Class Picker
 
             ' Reads e's year, month and day as Persian solar parts, zero-padded, for example
             ' 1402/01/05.
-            Dim ST As String = e.Year & "/" & Format(e.Month, "00") & "/" & Format(e.Day, "00")
-
-            Dim ds As New System.Globalization.GregorianCalendar
             Dim DateL As String = e.Year & "/" & Format(e.Month, "00") & "/" & Format(e.Day, "00")
             Dim DD As Date
             DD = SunCalendar.SunCalendar.Shamsi2Miladi(DateL)
@@ -71,7 +67,7 @@ Partial Public Class Picker
             Return _displayedDate
         End Get
     End Property
-    Private Sub ShowYearView(ByVal e As System.Object, ByVal s As System.EventArgs) Handles DMonth.Click
+    Private Sub ShowYearView(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DMonth.Click
         _viewMode = ViewMode.Year
         ' Hides the day grid in column 1 and gives column 2 to the 12-cell month, year and decade
         ' grid. SelectViewCell and ResetToMonthView swap the two back.
@@ -148,7 +144,7 @@ Partial Public Class Picker
         Me.btnToday.Tag = Me.DToday.Tag
         Me.tblMonth.Visible = True
     End Sub
-    Private Sub ExpandViewRange(ByVal e As System.Object, ByVal s As System.EventArgs) Handles btnT.Click
+    Private Sub ExpandViewRange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnT.Click
         ' Each click climbs exactly one level, Year to Decade or Decade to Century. The mode
         ' changes before the checks below, so the new level's grid is filled in the same click. In
         ' Century mode nothing changes here, and the Century block redraws the same century.
@@ -204,7 +200,7 @@ Partial Public Class Picker
             Me.CellButton12.Text = MI + 100 & " - " & MI + 109
         End If
     End Sub
-    Private Sub SelectViewCell(ByVal e As System.Object, ByVal s As System.EventArgs) Handles CellButton12.Click, CellButton11.Click, CellButton10.Click, CellButton9.Click, CellButton8.Click, CellButton7.Click, CellButton6.Click, CellButton5.Click, CellButton4.Click, CellButton3.Click, CellButton2.Click, CellButton1.Click
+    Private Sub SelectViewCell(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CellButton12.Click, CellButton11.Click, CellButton10.Click, CellButton9.Click, CellButton8.Click, CellButton7.Click, CellButton6.Click, CellButton5.Click, CellButton4.Click, CellButton3.Click, CellButton2.Click, CellButton1.Click
         ' 0.1pro: set selected month
         If _viewMode = ViewMode.Year Then
             _viewMode = ViewMode.Month
@@ -214,21 +210,21 @@ Partial Public Class Picker
                 ' In Year mode btnT holds the year and the clicked cell's Tag holds the month
                 ' number 1 to 12.
                 _gregorianYear = Me.btnT.Text
-                _gregorianMonth = e.tag
+                _gregorianMonth = sender.tag
             ElseIf CalenderType = CalendarStyle.Hijri Then
                 _hijriYear = Me.btnT.Text
-                _hijriMonth = e.tag
+                _hijriMonth = sender.tag
             Else
                 _jalaliYear = Me.btnT.Text
-                _jalaliMonth = e.tag
+                _jalaliMonth = sender.tag
             End If
             Me.tblMonth.Visible = False
-            UpdateMonthView(btnT.Text, e.tag)
+            UpdateMonthView(btnT.Text, sender.tag)
         ElseIf _viewMode = ViewMode.Decade Then
             ' The clicked year becomes the header, which ShowYearView and SelectViewCell later
             ' read back as an Integer.
-            Me.btnT.Text = e.text
-            Me.btnT.Tag = e.text
+            Me.btnT.Text = sender.text
+            Me.btnT.Tag = sender.text
             Me.CellButton1.ForeColor = Drawing.Color.Black
             Me.CellButton12.ForeColor = Drawing.Color.Black
 
@@ -288,7 +284,7 @@ Partial Public Class Picker
             Me.CellButton12.Tag = 12
         ElseIf _viewMode = ViewMode.Century Then
             _viewMode = ViewMode.Decade
-            Me.btnT.Text = e.text
+            Me.btnT.Text = sender.text
             Dim S3() As String = Me.btnT.Text.Split("-")
             ' A clicked range such as "2030 - 2039" yields MI 2030, and the grid is redrawn as the
             ' decade view for that range.
@@ -309,10 +305,10 @@ Partial Public Class Picker
             Me.CellButton12.Text = MI + 10
         End If
     End Sub
-    Private Sub ResetToMonthView(ByVal e As System.Object, ByVal s As System.EventArgs) Handles btnToday.Click
+    Private Sub ResetToMonthView(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnToday.Click
         ' Resets the cell counter before RefreshDates rebuilds the day grid, then brings the day
         ' grid back into view.
-        _cellIndex = 0
+        _monthStep = 0
         _viewMode = ViewMode.Month
         Me.CellButton1.ForeColor = Drawing.Color.Black
         Me.CellButton12.ForeColor = Drawing.Color.Black
@@ -325,12 +321,12 @@ Partial Public Class Picker
     ''' Rebuilds the dates and passes the Today button as sender to DayClick handlers. The popup
     ''' stays open, unlike a click on a day cell.
     ''' </summary>
-    Private Sub SelectDay(ByVal e As System.Object, ByVal s As System.EventArgs) Handles DToday.Click
-        _cellIndex = 0
+    Private Sub SelectDay(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DToday.Click
+        _monthStep = 0
         RefreshDates()
-        _dateFormat = e.Text
+        _selectedDate = sender.Text
 
-        RaiseEvent DayClick(e, s)
+        RaiseEvent DayClick(sender, e)
     End Sub
 
 End Class

@@ -22,21 +22,21 @@ Partial Public Class Picker
     ''' Handles the three forward buttons. In month view it steps one month in the active calendar;
     ''' otherwise it moves the year, decade or century shown in the title and the twelve cells.
     ''' </summary>
-    Private Sub NavigateNext(ByVal e As Object, ByVal s As System.EventArgs) Handles DNextMonth.Click, GlassButton1.Click, GlassButton4.Click
+    Private Sub NavigateNext(ByVal sender As Object, ByVal e As System.EventArgs) Handles DNextMonth.Click, GlassButton1.Click, GlassButton4.Click
         ' This is the month step for the month view. Other routines may read it later, and
         ' HijriCorrection sets it back to 0.
-        _cellIndex = 1
+        _monthStep = 1
         If CalendarViewMode = ViewMode.Month Then
             If CalenderType = CalendarStyle.Gregorian Then
                 ' The result of AddMonthsToYearMonth is split on "/", and its first two parts go
                 ' to UpdateMonthView as year and month.
-                Dim VA() As String = AddMonthsToYearMonth(_gregorianYear, _gregorianMonth, _cellIndex).Split("/")
+                Dim VA() As String = AddMonthsToYearMonth(_gregorianYear, _gregorianMonth, _monthStep).Split("/")
                 UpdateMonthView(VA(0), VA(1))
             ElseIf CalenderType = CalendarStyle.Hijri Then
-                Dim VA() As String = AddMonthsToYearMonth(_hijriYear, _hijriMonth, _cellIndex).Split("/")
+                Dim VA() As String = AddMonthsToYearMonth(_hijriYear, _hijriMonth, _monthStep).Split("/")
                 UpdateMonthView(VA(0), VA(1))
             ElseIf CalenderType = CalendarStyle.Jalali Then
-                Dim VA() As String = AddMonthsToYearMonth(_jalaliYear, _jalaliMonth, _cellIndex).Split("/")
+                Dim VA() As String = AddMonthsToYearMonth(_jalaliYear, _jalaliMonth, _monthStep).Split("/")
                 UpdateMonthView(VA(0), VA(1))
             End If
         Else
@@ -95,17 +95,17 @@ Partial Public Class Picker
     ''' This mirrors NavigateNext for the three backward buttons. Every step has the same size but
     ''' the opposite sign.
     ''' </summary>
-    Private Sub NavigatePrevious(ByVal e As Object, ByVal s As System.EventArgs) Handles GlassButton2.Click, DPrevMonth.Click, GlassButton3.Click
-        _cellIndex = -1
+    Private Sub NavigatePrevious(ByVal sender As Object, ByVal e As System.EventArgs) Handles GlassButton2.Click, DPrevMonth.Click, GlassButton3.Click
+        _monthStep = -1
         If CalendarViewMode = ViewMode.Month Then
             If CalenderType = CalendarStyle.Gregorian Then
-                Dim VA() As String = AddMonthsToYearMonth(_gregorianYear, _gregorianMonth, _cellIndex).Split("/")
+                Dim VA() As String = AddMonthsToYearMonth(_gregorianYear, _gregorianMonth, _monthStep).Split("/")
                 UpdateMonthView(VA(0), VA(1))
             ElseIf CalenderType = CalendarStyle.Hijri Then
-                Dim VA() As String = AddMonthsToYearMonth(_hijriYear, _hijriMonth, _cellIndex).Split("/")
+                Dim VA() As String = AddMonthsToYearMonth(_hijriYear, _hijriMonth, _monthStep).Split("/")
                 UpdateMonthView(VA(0), VA(1))
             ElseIf CalenderType = CalendarStyle.Jalali Then
-                Dim VA() As String = AddMonthsToYearMonth(_jalaliYear, _jalaliMonth, _cellIndex).Split("/")
+                Dim VA() As String = AddMonthsToYearMonth(_jalaliYear, _jalaliMonth, _monthStep).Split("/")
                 UpdateMonthView(VA(0), VA(1))
             End If
         Else
@@ -165,10 +165,10 @@ Partial Public Class Picker
     ''' </summary>
     Public Property TextAlignment() As ContentAlignment
         Get
-            Return _titleAlignment
+            Return _textAlignment
         End Get
         Set(ByVal value As ContentAlignment)
-            _titleAlignment = value
+            _textAlignment = value
         End Set
     End Property
 
@@ -198,10 +198,10 @@ Partial Public Class Picker
     <CategoryAttribute("Calendar Appearance")> _
     Public Property SubtitleFont() As Font
         Get
-            Return _dayFont
+            Return _subtitleFont
         End Get
         Set(ByVal value As Font)
-            _dayFont = value
+            _subtitleFont = value
             ApplyFonts()
         End Set
     End Property
@@ -228,10 +228,10 @@ Partial Public Class Picker
     <CategoryAttribute("Calendar Appearance")> _
     Public Property NextMonthDaysFont() As Font
         Get
-            Return _holidayFont
+            Return _nextMonthDaysFont
         End Get
         Set(ByVal value As Font)
-            _holidayFont = value
+            _nextMonthDaysFont = value
             RefreshDates()
         End Set
     End Property
@@ -248,10 +248,10 @@ Partial Public Class Picker
     <CategoryAttribute("Calendar Appearance")> _
 Public Property OptionButtonFont() As Font
         Get
-            Return _monthFont
+            Return _optionButtonFont
         End Get
         Set(ByVal value As Font)
-            _monthFont = value
+            _optionButtonFont = value
             ApplyFonts()
         End Set
     End Property
@@ -324,21 +324,21 @@ Public Property NextMonthDaysColor() As Color
     <CategoryAttribute("Calendar Options")> _
    Public Property ShowNextMonth() As Boolean
         Get
-            Return _showGregorianDates
+            Return _showNextMonth
         End Get
         Set(ByVal value As Boolean)
-            _showGregorianDates = value
+            _showNextMonth = value
             RefreshDates()
         End Set
     End Property
     <CategoryAttribute("Calendar Options")> _
  Public Property WeekStartDay() As WeekDayGregorian
         Get
-            Return _firstDayOfWeek
+            Return _weekStartDay
         End Get
         Set(ByVal value As WeekDayGregorian)
             ' Both the header and the date grid depend on the first weekday, so both are rebuilt.
-            _firstDayOfWeek = value
+            _weekStartDay = value
             UpdateDayNames()
             RefreshDates()
         End Set
@@ -386,13 +386,13 @@ Public Property SecondHoliday() As WeekDayGregorian
     <CategoryAttribute("Calendar Options")> _
 Public Property HijriCorrection() As Integer
         Get
-            Return _dayIndex
+            Return _hijriCorrection
         End Get
         Set(ByVal value As Integer)
-            _dayIndex = value
+            _hijriCorrection = value
             ' This clears the ±1 step left by the last Next or Previous click before the today
             ' button and the dates are rebuilt with the new correction.
-            _cellIndex = 0
+            _monthStep = 0
             UpdateTodayButton()
             RefreshDates()
         End Set
@@ -403,10 +403,10 @@ Public Property HijriCorrection() As Integer
     <CategoryAttribute("Calendar Appearance")> _
     Public Property SelectedDate() As String
         Get
-            Return _dateFormat
+            Return _selectedDate
         End Get
         Set(ByVal value As String)
-            _dateFormat = value
+            _selectedDate = value
         End Set
     End Property
 

@@ -11,9 +11,9 @@ Partial Public Class Picker
     ''' </summary>
     Private _gregorianCulture As CultureInfo
     Private _hijriCulture As CultureInfo
-    Private _formatCulture As CultureInfo
+    Private _jalaliCulture As CultureInfo
     Private _persianCalendar As System.Globalization.PersianCalendar
-    Private _cellIndex As Integer
+    Private _monthStep As Integer
     ''' <summary>
     ''' The month and year are tracked separately for each calendar because one displayed day
     ''' usually falls in a different month and year in each. For example, the Persian year starts in
@@ -31,23 +31,23 @@ Partial Public Class Picker
     ''' values be derived from a single shared instant.
     ''' </summary>
     Private _displayedDate As DateTime
-    Private _titleAlignment As ContentAlignment
+    Private _textAlignment As ContentAlignment
     Private _titleMode As TitleMode
     Private _titleFont As Font
-    Private _dayFont As Font
+    Private _subtitleFont As Font
     Private _daysFont As Font
     Private _prevMonthDaysFont As Font
-    Private _holidayFont As Font
+    Private _nextMonthDaysFont As Font
     Private _monthNameFont As Font
-    Private _monthFont As Font
+    Private _optionButtonFont As Font
     Private _thisMonthDayColor As Color
     Private _prevMonthDaysColor As Color
     Private _nextMonthDaysColor As Color
     Private _holidayColor As Color
     Private _calendarStyle As CalendarStyle
     Private _showPrevMonth As Boolean
-    Private _showGregorianDates As Boolean
-    Private _firstDayOfWeek As WeekDayGregorian
+    Private _showNextMonth As Boolean
+    Private _weekStartDay As WeekDayGregorian
     Private _dayKind As DayType
     ''' <summary>
     ''' Two holiday weekdays can be set, and they may be the same day.
@@ -55,8 +55,8 @@ Partial Public Class Picker
     Private _firstHoliday As WeekDayGregorian
     Private _secondHoliday As WeekDayGregorian
     Private _viewMode As ViewMode
-    Private _dayIndex As Integer
-    Private _dateFormat As String
+    Private _hijriCorrection As Integer
+    Private _selectedDate As String
 #End Region
 
 #Region "SmallControls"
@@ -938,7 +938,7 @@ Partial Public Class Picker
     Friend WithEvents DM42 As GARTALIN.Windows.Forms.CButton
     ''' <summary>
     ''' There are seven weekday headers, one for each day of the week. Their order must follow
-    ''' _firstDayOfWeek so that each header lines up with the day buttons below it.
+    ''' _weekStartDay so that each header lines up with the day buttons below it.
     ''' </summary>
     Friend WithEvents WeekdayHeader1 As GARTALIN.Windows.Forms.CButton
     Friend WithEvents WeekdayHeader2 As GARTALIN.Windows.Forms.CButton

@@ -36,7 +36,7 @@ Partial Public Class Picker
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 1)).Tag = YearInt & "/" & Format(MonthInt, "00") & "/" & Format(i, "00")
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 1)).Font = _daysFont
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 1)).ForeColor = _thisMonthDayColor
-                    CType(Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 1)), CButton).TextAlign = _titleAlignment
+                    CType(Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 1)), CButton).TextAlign = _textAlignment
                 Next
             Else
                 For i As Integer = 1 To DaysInMonth
@@ -45,7 +45,7 @@ Partial Public Class Picker
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 1)).Tag = YearInt & "/" & Format(MonthInt, "00") & "/" & Format(i, "00")
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 1)).Font = _daysFont
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 1)).ForeColor = _thisMonthDayColor
-                    CType(Me.tblDays.Controls("Day" & CStr(i + DayInt - 1)), CButton).TextAlign = _titleAlignment
+                    CType(Me.tblDays.Controls("Day" & CStr(i + DayInt - 1)), CButton).TextAlign = _textAlignment
                 Next
             End If
         ElseIf WeekStartDay = WeekDayGregorian.Sunday Then
@@ -57,7 +57,7 @@ Partial Public Class Picker
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 2)).Tag = YearInt & "/" & Format(MonthInt, "00") & "/" & Format(i, "00")
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 2)).Font = _daysFont
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 2)).ForeColor = _thisMonthDayColor
-                    CType(Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 2)), CButton).TextAlign = _titleAlignment
+                    CType(Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 2)), CButton).TextAlign = _textAlignment
                 Next
             Else
                 For i As Integer = 1 To DaysInMonth
@@ -65,7 +65,7 @@ Partial Public Class Picker
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 2)).Tag = YearInt & "/" & Format(MonthInt, "00") & "/" & Format(i, "00")
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 2)).Font = _daysFont
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 2)).ForeColor = _thisMonthDayColor
-                    CType(Me.tblDays.Controls("Day" & CStr(i + DayInt - 2)), CButton).TextAlign = _titleAlignment
+                    CType(Me.tblDays.Controls("Day" & CStr(i + DayInt - 2)), CButton).TextAlign = _textAlignment
                 Next
             End If
         ElseIf WeekStartDay = WeekDayGregorian.Monday Then
@@ -75,7 +75,7 @@ Partial Public Class Picker
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 3)).Tag = YearInt & "/" & Format(MonthInt, "00") & "/" & Format(i, "00")
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 3)).Font = _daysFont
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 3)).ForeColor = _thisMonthDayColor
-                    CType(Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 3)), CButton).TextAlign = _titleAlignment
+                    CType(Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 3)), CButton).TextAlign = _textAlignment
                 Next
             Else
                 For i As Integer = 1 To DaysInMonth
@@ -83,7 +83,7 @@ Partial Public Class Picker
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 3)).Tag = YearInt & "/" & Format(MonthInt, "00") & "/" & Format(i, "00")
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 3)).Font = _daysFont
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 3)).ForeColor = _thisMonthDayColor
-                    CType(Me.tblDays.Controls("Day" & CStr(i + DayInt - 3)), CButton).TextAlign = _titleAlignment
+                    CType(Me.tblDays.Controls("Day" & CStr(i + DayInt - 3)), CButton).TextAlign = _textAlignment
                 Next
             End If
         ElseIf WeekStartDay = WeekDayGregorian.Tuesday Then
@@ -93,7 +93,7 @@ Partial Public Class Picker
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 4)).Tag = YearInt & "/" & Format(MonthInt, "00") & "/" & Format(i, "00")
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 4)).Font = _daysFont
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 4)).ForeColor = _thisMonthDayColor
-                    CType(Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 4)), CButton).TextAlign = _titleAlignment
+                    CType(Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 4)), CButton).TextAlign = _textAlignment
                 Next
             Else
                 For i As Integer = 1 To DaysInMonth
@@ -101,7 +101,7 @@ Partial Public Class Picker
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 4)).Tag = YearInt & "/" & Format(MonthInt, "00") & "/" & Format(i, "00")
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 4)).Font = _daysFont
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 4)).ForeColor = _thisMonthDayColor
-                    CType(Me.tblDays.Controls("Day" & CStr(i + DayInt - 4)), CButton).TextAlign = _titleAlignment
+                    CType(Me.tblDays.Controls("Day" & CStr(i + DayInt - 4)), CButton).TextAlign = _textAlignment
                 Next
             End If
         ElseIf WeekStartDay = WeekDayGregorian.Wednesday Then
@@ -111,7 +111,7 @@ Partial Public Class Picker
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 5)).Tag = YearInt & "/" & Format(MonthInt, "00") & "/" & Format(i, "00")
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 5)).Font = _daysFont
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 5)).ForeColor = _thisMonthDayColor
-                    CType(Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 5)), CButton).TextAlign = _titleAlignment
+                    CType(Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 5)), CButton).TextAlign = _textAlignment
                 Next
             Else
                 For i As Integer = 1 To DaysInMonth
@@ -119,7 +119,7 @@ Partial Public Class Picker
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 5)).Tag = YearInt & "/" & Format(MonthInt, "00") & "/" & Format(i, "00")
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 5)).Font = _daysFont
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 5)).ForeColor = _thisMonthDayColor
-                    CType(Me.tblDays.Controls("Day" & CStr(i + DayInt - 5)), CButton).TextAlign = _titleAlignment
+                    CType(Me.tblDays.Controls("Day" & CStr(i + DayInt - 5)), CButton).TextAlign = _textAlignment
                 Next
             End If
         ElseIf WeekStartDay = WeekDayGregorian.Thursday Then
@@ -129,7 +129,7 @@ Partial Public Class Picker
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 6)).Tag = YearInt & "/" & Format(MonthInt, "00") & "/" & Format(i, "00")
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 6)).Font = _daysFont
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 6)).ForeColor = _thisMonthDayColor
-                    CType(Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 6)), CButton).TextAlign = _titleAlignment
+                    CType(Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 6)), CButton).TextAlign = _textAlignment
                 Next
             Else
                 For i As Integer = 1 To DaysInMonth
@@ -137,7 +137,7 @@ Partial Public Class Picker
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 6)).Tag = YearInt & "/" & Format(MonthInt, "00") & "/" & Format(i, "00")
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 6)).Font = _daysFont
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 6)).ForeColor = _thisMonthDayColor
-                    CType(Me.tblDays.Controls("Day" & CStr(i + DayInt - 6)), CButton).TextAlign = _titleAlignment
+                    CType(Me.tblDays.Controls("Day" & CStr(i + DayInt - 6)), CButton).TextAlign = _textAlignment
                 Next
             End If
         ElseIf WeekStartDay = WeekDayGregorian.Friday Then
@@ -147,7 +147,7 @@ Partial Public Class Picker
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 7)).Tag = YearInt & "/" & Format(MonthInt, "00") & "/" & Format(i, "00")
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 7)).Font = _daysFont
                     Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 7)).ForeColor = _thisMonthDayColor
-                    CType(Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 7)), CButton).TextAlign = _titleAlignment
+                    CType(Me.tblDays.Controls("Day" & CStr(i + 7 + DayInt - 7)), CButton).TextAlign = _textAlignment
                 Next
             Else
                 For i As Integer = 1 To DaysInMonth
@@ -155,7 +155,7 @@ Partial Public Class Picker
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 7)).Tag = YearInt & "/" & Format(MonthInt, "00") & "/" & Format(i, "00")
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 7)).Font = _daysFont
                     Me.tblDays.Controls("Day" & CStr(i + DayInt - 7)).ForeColor = _thisMonthDayColor
-                    CType(Me.tblDays.Controls("Day" & CStr(i + DayInt - 7)), CButton).TextAlign = _titleAlignment
+                    CType(Me.tblDays.Controls("Day" & CStr(i + DayInt - 7)), CButton).TextAlign = _textAlignment
                 Next
             End If
         End If
@@ -220,7 +220,7 @@ Partial Public Class Picker
                 Me.tblDays.Controls("Day" & CStr(i)).Tag = PrevMonthSplited(0) & "/" & Format(CInt(PrevMonthSplited(1)), "00") & "/" & Format(PrevMonthDays - NumberOfEmptyControls + i, "00")
                 Me.tblDays.Controls("Day" & CStr(i)).ForeColor = _lastMonthDayColor
                 Me.tblDays.Controls("Day" & CStr(i)).Font = _prevMonthDaysFont
-                CType(Me.tblDays.Controls("Day" & CStr(i)), CButton).TextAlign = _titleAlignment
+                CType(Me.tblDays.Controls("Day" & CStr(i)), CButton).TextAlign = _textAlignment
             Next
         End If
 
@@ -237,13 +237,13 @@ Partial Public Class Picker
 
             Dim Year_Month_NextMonth As String() = AddMonthsToYearMonth(YearInt, MonthInt, 1).Split("/"c)
 
-            Dim DaysOfNextMounth As Integer = 0
+            Dim DaysOfNextMonth As Integer = 0
             If CalenderType = CalendarStyle.Gregorian Then
-                DaysOfNextMounth = System.DateTime.DaysInMonth(CInt(Year_Month_NextMonth(0)), CInt(Year_Month_NextMonth(1)))
+                DaysOfNextMonth = System.DateTime.DaysInMonth(CInt(Year_Month_NextMonth(0)), CInt(Year_Month_NextMonth(1)))
             ElseIf CalenderType = CalendarStyle.Hijri Then
-                DaysOfNextMounth = _hijriCulture.Calendar.GetDaysInMonth(CInt(Year_Month_NextMonth(0)), CInt(Year_Month_NextMonth(1)))
+                DaysOfNextMonth = _hijriCulture.Calendar.GetDaysInMonth(CInt(Year_Month_NextMonth(0)), CInt(Year_Month_NextMonth(1)))
             Else
-                DaysOfNextMounth = GARTALIN.[Date].SunCalendar.SunCalendar.DaysInMonth(CInt(Year_Month_NextMonth(0)), CInt(Year_Month_NextMonth(1)))
+                DaysOfNextMonth = GARTALIN.[Date].SunCalendar.SunCalendar.DaysInMonth(CInt(Year_Month_NextMonth(0)), CInt(Year_Month_NextMonth(1)))
             End If
 
 
@@ -260,8 +260,8 @@ Partial Public Class Picker
                 Me.tblDays.Controls("Day" & CStr(42 - NumberOfEmptyControls + i)).Text = Format(i, "00")
                 Me.tblDays.Controls("Day" & CStr(42 - NumberOfEmptyControls + i)).Tag = Year_Month_NextMonth(0) & "/" & Format(CInt(Year_Month_NextMonth(1)), "00") & "/" & Format(i, "00")
                 Me.tblDays.Controls("Day" & CStr(42 - NumberOfEmptyControls + i)).ForeColor = _nextMonthDaysColor
-                Me.tblDays.Controls("Day" & CStr(42 - NumberOfEmptyControls + i)).Font = _holidayFont
-                CType(Me.tblDays.Controls("Day" & CStr(42 - NumberOfEmptyControls + i)), CButton).TextAlign = _titleAlignment
+                Me.tblDays.Controls("Day" & CStr(42 - NumberOfEmptyControls + i)).Font = _nextMonthDaysFont
+                CType(Me.tblDays.Controls("Day" & CStr(42 - NumberOfEmptyControls + i)), CButton).TextAlign = _textAlignment
             Next
         End If
 
