@@ -8,21 +8,21 @@ Public Class CalendarView
         StyleThree = 2
     End Enum
 
-    Private pdrViewMode As ViewMode = ViewMode.StyleOne
+    Private _viewMode As ViewMode = ViewMode.StyleOne
     Public Property CalendarViewMode() As ViewMode
         Get
-            Return pdrViewMode
+            Return _viewMode
         End Get
         Set(ByVal value As ViewMode)
-            pdrViewMode = value
+            _viewMode = value
 
-            Me.pdlyViewChange()
+            Me.ApplyViewMode()
         End Set
     End Property
 
 
-    Private Sub pdlyViewChange()
-        Select Case Me.pdrViewMode
+    Private Sub ApplyViewMode()
+        Select Case Me._viewMode
             Case ViewMode.StyleOne
                 Me.tlpMonthView.SetRowSpan(Me.btnNextMonth, 1)
                 Me.tlpMonthView.SetRowSpan(Me.btnPrevMonth, 1)

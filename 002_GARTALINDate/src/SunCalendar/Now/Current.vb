@@ -11,7 +11,7 @@ Namespace SunCalendar.Now
     ''' first row is for a 365-day year and the second for a 366-day year, so index 2 gives 59 or
     ''' 60.
     ''' </summary>
-    Private Digit_Day_Max As Integer(,) _
+    Private _gregorianDaysBeforeMonth As Integer(,) _
             = {{0, 31, 59, 90, 120, 151, 181, 212, 243, 273, 304, 334, 365},
                {0, 31, 60, 91, 121, 152, 182, 213, 244, 274, 305, 335, 366}}
     ''' <summary>
@@ -19,7 +19,7 @@ Namespace SunCalendar.Now
     ''' 30, then 29 or 30. The rows differ only in the year total at index 12. Month 8 reads index
     ''' 7, which is 216, so 1402/08/15 is day 231.
     ''' </summary>
-    Private Digit_Day_Mah As Integer(,) = {{0, 31, 62, 93, 124, 155, 186, 216, 246, 276, 306, 336, 365},
+    Private _persianDaysBeforeMonth As Integer(,) = {{0, 31, 62, 93, 124, 155, 186, 216, 246, 276, 306, 336, 365},
                                            {0, 31, 62, 93, 124, 155, 186, 216, 246, 276, 306, 336, 366}}
 
     ''' <summary>
@@ -27,9 +27,9 @@ Namespace SunCalendar.Now
     ''' GetDayOfYear and GetDayName read it. DayOfYear and DayOfWeek therefore describe whichever
     ''' date was formatted last.
     ''' </summary>
-    Private Selected_TarMoo As Integer
-    Private Selected_TarMah As Integer
-    Private Selected_TarRoz As Integer
+    Private _selectedYear As Integer
+    Private _selectedMonth As Integer
+    Private _selectedDay As Integer
 
     Private Culture_SH As New CultureInfo("en-US")
     Private Hijri_Calendar_SH As New System.Globalization.HijriCalendar
@@ -134,7 +134,7 @@ Namespace SunCalendar.Now
     End Property
 
     ''' <summary>
-    ''' Needs Selected_TarMoo, Selected_TarMah and Selected_TarRoz to already hold a date, as they
+    ''' Needs _selectedYear, _selectedMonth and _selectedDay to already hold a date, as they
     ''' do after reading ShortDate or LongDate. They start at zero.
     ''' </summary>
     Public ReadOnly Property DayOfWeek() As Integer
@@ -299,14 +299,14 @@ Namespace SunCalendar.Now
 #Region " get Month/Day Name "
 
     ''' <summary>
-    ''' The first eight characters keep "yyyy/mm/", so the input must already be padded. CD2 values
+    ''' The first eight characters keep "yyyy/mm/", so the input must already be padded. WeekdayNumber values
     ''' outside 1 to 7 give an empty string.
     ''' </summary>
     Private Function GetDay(ByVal _date As String) As String
         '/*****************************************************/'
         Dim _s As String = Mid(_date, 1, 8) & "01"
         '/*****************************************************/'
-        Select Case CD2(_s)
+        Select Case WeekdayNumber(_s)
             Case 5
                 Return WeekDay.Chaharshanbeh.ToString()
             Case 6
@@ -327,14 +327,14 @@ Namespace SunCalendar.Now
     End Function
 
     ''' <summary>
-    ''' Returns the weekday number as text, "1" to "7", or empty text when CD2 returns anything
+    ''' Returns the weekday number as text, "1" to "7", or empty text when WeekdayNumber returns anything
     ''' else.
     ''' </summary>
     Private Function GetDayNum(ByVal _date As String) As String
         '/*****************************************************/'
         Dim _s As String = Mid(_date, 1, 8) & "01"
         '/*****************************************************/'
-        Select Case CD2(_s)
+        Select Case WeekdayNumber(_s)
             Case 4
                 Return 4
             Case 5
@@ -358,7 +358,7 @@ Namespace SunCalendar.Now
         '/**************************************************/'
         Dim _s As String = Mid(_date, 1, 5) & "01"
         '/**************************************************/'
-        Select Case CD2(_s)
+        Select Case WeekdayNumber(_s)
             Case 5
                 Return WeekDay.Chaharshanbeh.ToString()
             Case 6
@@ -417,14 +417,14 @@ Namespace SunCalendar.Now
 #Region " Day Of Year / Day Of Week "
 
     ''' <summary>
-    ''' Day of the year is the days before the month from Digit_Day_Mah plus the day. The row
+    ''' Day of the year is the days before the month from _persianDaysBeforeMonth plus the day. The row
     ''' follows IsLeapYear, not IsKabiseh.
     ''' </summary>
     Private Function GetDayOfYear() As Integer
-        If IsLeapYear(Selected_TarMoo) Then
-            Return Digit_Day_Mah(1, Selected_TarMah - 1) + Selected_TarRoz
+        If IsLeapYear(_selectedYear) Then
+            Return _persianDaysBeforeMonth(1, _selectedMonth - 1) + _selectedDay
         Else
-            Return Digit_Day_Mah(0, Selected_TarMah - 1) + Selected_TarRoz
+            Return _persianDaysBeforeMonth(0, _selectedMonth - 1) + _selectedDay
         End If
     End Function
 
@@ -434,15 +434,15 @@ Namespace SunCalendar.Now
     ''' year and 1380.
     ''' </summary>
     Private Function GetDayName() As Integer
-        Dim _count As Integer = Selected_TarMoo - 1376 + DayOfYear
+        Dim _count As Integer = _selectedYear - 1376 + DayOfYear
         ' After 1380, one day is added for each leap year from 1380 up to the year before. For
         ' 1380 and earlier, one is subtracted for each leap year from the year through 1380.
-        If Selected_TarMoo > 1380 Then
-            For i As Integer = 1380 To Selected_TarMoo - 1
+        If _selectedYear > 1380 Then
+            For i As Integer = 1380 To _selectedYear - 1
                 If IsLeapYear(i) Then _count += 1
             Next
         Else
-            For i As Integer = Selected_TarMoo To 1380
+            For i As Integer = _selectedYear To 1380
                 If IsLeapYear(i) Then _count -= 1
             Next
         End If
@@ -590,7 +590,7 @@ Namespace SunCalendar.Now
                 _esfandDays = 29
             End If
             Dim _total As Double = _day + _year + _monthDays + _extraDays + _esfandDays
-            ' Same mapping as CD2: remainder 0 gives "6", remainder 1 gives "7" and any other r
+            ' Same mapping as WeekdayNumber: remainder 0 gives "6", remainder 1 gives "7" and any other r
             ' gives r - 1. The text then picks the name below.
             Selected_Day_We = CStr(_total Mod 7 - 1)
             If _total Mod 7 - 1 = -1 Then Selected_Day_We = CStr(6)
@@ -631,7 +631,7 @@ Namespace SunCalendar.Now
 
     ''' <summary>
     ''' Day number of a yyyy/mm/dd date, counted from year 1331. AddDays, SubtractDays, DateDiff and
-    ''' ConvertToMiladi use it, and GetToday and CD2 repeat the same arithmetic inline. Example:
+    ''' ConvertToMiladi use it, and GetToday and WeekdayNumber repeat the same arithmetic inline. Example:
     ''' 1402/01/01 gives 1 + 25932 + 0 = 25933. Input failing IsValidShortDate shows a message box
     ''' and returns 0.
     ''' </summary>
@@ -1038,12 +1038,12 @@ Namespace SunCalendar.Now
 
 #End Region
 
-#Region " CONVERT SH. CD2 "
+#Region " CONVERT SH. WeekdayNumber "
 
-    Private Function CD2(ByVal _shortdate As String) As Integer
-        Dim ten As Double
-        Dim year10 As Double
-        Dim yyy As Double
+    Private Function WeekdayNumber(ByVal _shortdate As String) As Integer
+        Dim yearDays As Double
+        Dim monthIndex As Double
+        Dim dayOfMonth As Double
         Dim DD As Double 'Count DAY
         Dim DD_Month As Double
         Dim DD_Esfand As Double
@@ -1051,24 +1051,24 @@ Namespace SunCalendar.Now
         '/***********************************/'
         _shortdate = GetYear(_shortdate) & "/" & GetMonth(_shortdate) & SSB
         If IsValidShortDate(_shortdate) = True Then
-            ten = CDbl(Mid(_shortdate, 1, 4))
-            year10 = CDbl(Mid(_shortdate, 6, 2)) - 1
-            yyy = CDbl(Mid(_shortdate, 9, 2))
-            ten -= 1331
-            ten *= 365
-            ten += Fix((CLng(ten) \ 365) / 4)
-            If IsKabiseh(Mid(_shortdate, 1, 4) & SB) = True Then ten -= 1
-            If year10 <= 6 Then DD = (year10 * 31)
-            If Val(year10) >= 7 And Val(year10) <= 11 Then
+            yearDays = CDbl(Mid(_shortdate, 1, 4))
+            monthIndex = CDbl(Mid(_shortdate, 6, 2)) - 1
+            dayOfMonth = CDbl(Mid(_shortdate, 9, 2))
+            yearDays -= 1331
+            yearDays *= 365
+            yearDays += Fix((CLng(yearDays) \ 365) / 4)
+            If IsKabiseh(Mid(_shortdate, 1, 4) & SB) = True Then yearDays -= 1
+            If monthIndex <= 6 Then DD = (monthIndex * 31)
+            If Val(monthIndex) >= 7 And Val(monthIndex) <= 11 Then
                 DD = 186
-                DD_Month = ((year10 - 6) * 30)
+                DD_Month = ((monthIndex - 6) * 30)
             End If
-            If year10 = 12 Then
+            If monthIndex = 12 Then
                 DD = 186
-                DD_Month = ((year10 - 6) * 30)
+                DD_Month = ((monthIndex - 6) * 30)
                 DD_Esfand = 29
             End If
-            Dim _total As Double = yyy + ten + DD + DD_Month + DD_Esfand
+            Dim _total As Double = dayOfMonth + yearDays + DD + DD_Month + DD_Esfand
             ' A remainder r of the count by 7 gives r - 1, except that 0 gives 6 and 1 gives 7.
             _result = CInt(_total Mod 7 - 1)
             If _total Mod 7 - 1 = -1 Then _result = 6
@@ -1279,37 +1279,37 @@ Namespace SunCalendar.Now
     End Function
 
     ''' <summary>
-    ''' Sets Selected_TarMoo, Selected_TarMah and Selected_TarRoz before formatting. DayOfWeek and
+    ''' Sets _selectedYear, _selectedMonth and _selectedDay before formatting. DayOfWeek and
     ''' DayOfYear read these fields, so the SA branch gets its weekday only because they are
     ''' assigned first. Val accepts unpadded parts: "1402/7/5" gives 1402, 7 and 5, and the SH
     ''' branch pads them back to "1402/07/05".
     ''' </summary>
     Private Function GetDate(ByVal _date As String, ByVal _ENUM_D As DateFormat2) As String
         '/********************************************/'
-        Selected_TarMoo = CInt(Val(Get_YMD(_date, DatePart.Year_G)))
-        Selected_TarMah = CInt(Val(Get_YMD(_date, DatePart.Month_G)))
-        Selected_TarRoz = CInt(Val(Get_YMD(_date, DatePart.Day_G)))
+        _selectedYear = CInt(Val(Get_YMD(_date, DatePart.Year_G)))
+        _selectedMonth = CInt(Val(Get_YMD(_date, DatePart.Month_G)))
+        _selectedDay = CInt(Val(Get_YMD(_date, DatePart.Day_G)))
         '/********************************************/'
         Select Case _ENUM_D
             Case DateFormat2.SA
                 ' An integer with no matching enum member prints as its digits through ToString.
                 Dim _Weekday As WeekDay = CType(DayOfWeek, WeekDay)
-                Dim _month_Arabi As MonthOfYear = CType(Selected_TarMah, MonthOfYear)
-                GetDate = _Weekday.ToString & "-" & CStr(Selected_TarRoz) & "-" & _month_Arabi.ToString & "-" & CStr(Selected_TarMoo)
+                Dim _month_Arabi As MonthOfYear = CType(_selectedMonth, MonthOfYear)
+                GetDate = _Weekday.ToString & "-" & CStr(_selectedDay) & "-" & _month_Arabi.ToString & "-" & CStr(_selectedYear)
             Case DateFormat2.SH
                 Dim out_month As String
-                If Selected_TarMah < 10 Then
-                    out_month = "0" & Selected_TarMah.ToString()
+                If _selectedMonth < 10 Then
+                    out_month = "0" & _selectedMonth.ToString()
                 Else
-                    out_month = Selected_TarMah.ToString()
+                    out_month = _selectedMonth.ToString()
                 End If
                 Dim out_day As String
-                If Selected_TarRoz < 10 Then
-                    out_day = "0" & Selected_TarRoz.ToString()
+                If _selectedDay < 10 Then
+                    out_day = "0" & _selectedDay.ToString()
                 Else
-                    out_day = Selected_TarRoz.ToString()
+                    out_day = _selectedDay.ToString()
                 End If
-                GetDate = CStr(Selected_TarMoo) & "/" & out_month & "/" & out_day
+                GetDate = CStr(_selectedYear) & "/" & out_month & "/" & out_day
         End Select
     End Function
 
