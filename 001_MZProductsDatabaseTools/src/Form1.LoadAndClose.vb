@@ -9,7 +9,7 @@ Partial Public Class Form1
     ' The text is split on carriage return only, so with CRLF endings each later piece starts with
     ' a line feed. The Trim below removes it, and lines left empty are skipped. Duplicate names
     ' are all added, in file order.
-    Dim lines() As String = sText.Split(Chr(13))
+    Dim lines() As String = sText.Split(ControlChars.Cr)
     For i As Integer = 0 To lines.Length - 1
       If lines(i).Trim <> "" Then
         ComboBox1.Items.Add(lines(i).Trim)

@@ -1,8 +1,5 @@
-Imports GARTALIN.Timetable
 Imports System.ComponentModel
 Imports System.Drawing.Drawing2D
-Imports GARTALIN.WorkingPeriod
-Imports GARTALIN.Events
 Imports PopupControl
 Imports System.Globalization
 Partial Public Class MonthViewCAL
