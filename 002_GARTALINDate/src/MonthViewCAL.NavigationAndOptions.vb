@@ -133,7 +133,7 @@ Partial Public Class MonthViewCAL
         End If
     End Sub
 #End Region
-#Region " Configration "
+#Region " Configuration "
     <Category("Calendar Appearance")>
     Property CalendarBorderColor As Color
         Get

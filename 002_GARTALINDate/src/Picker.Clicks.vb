@@ -10,36 +10,36 @@ Partial Public Class Picker
     ''' cell's Tag holds its full date in the active calendar, as FillDayCells writes it.
     ''' </summary>
     Private Sub ConfirmSelection(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DM1.Click, DM2.Click, DM3.Click, DM4.Click, DM5.Click, DM6.Click, DM7.Click, DM8.Click, DM9.Click, DM10.Click, DM11.Click, DM12.Click, DM13.Click, DM14.Click, DM15.Click, DM16.Click, DM17.Click, DM18.Click, DM19.Click, DM20.Click, DM21.Click, DM22.Click, DM23.Click, DM24.Click, DM25.Click, DM26.Click, DM27.Click, DM28.Click, DM29.Click, DM30.Click, DM31.Click, DM32.Click, DM33.Click, DM34.Click, DM35.Click, DM36.Click, DM37.Click, DM38.Click, DM39.Click, DM40.Click, DM41.Click, DM42.Click
-        Dim D As String = sender.Tag
-        _selectedDate = D
-        Dim DD As Date
-        Dim P As Popup
+        Dim cellDate As String = sender.Tag
+        _selectedDate = cellDate
+        Dim chosenDate As Date
+        Dim hostPopup As Popup
         If CalenderType = CalendarStyle.Gregorian Then
-            DD = Date.ParseExact(D, "yyyy/M/d", _gregorianCulture)
+            chosenDate = Date.ParseExact(cellDate, "yyyy/M/d", _gregorianCulture)
         ElseIf CalenderType = CalendarStyle.Hijri Then
             _hijriCulture = New System.Globalization.CultureInfo("ar-SA")
             ' The ar-SA culture parses year, month and day in its own default calendar and returns
             ' the matching Gregorian DateTime. Cell text not in "yyyy/M/d" form throws
             ' FormatException.
-            DD = Date.ParseExact(D, "yyyy/M/d", _hijriCulture)
+            chosenDate = Date.ParseExact(cellDate, "yyyy/M/d", _hijriCulture)
 
             ' Shifts the parsed Hijri date back by _hijriCorrection days, so a _hijriCorrection of 1
             ' yields the Gregorian day before the one parsed. The Gregorian and Persian branches apply
             ' no such shift.
-            DD = DD.AddDays(-1 * _hijriCorrection)
+            chosenDate = chosenDate.AddDays(-1 * _hijriCorrection)
 
         Else
-            Dim SK1() As String = SunCalendar.SunCalendar.Shamsi2Miladi(D).Split("/")
-            ' Converts the Persian solar date string in D straight to a Gregorian Date.
-            DD = SunCalendar.SunCalendar.Shamsi2MiladiD(D)
+            Dim miladiParts() As String = SunCalendar.SunCalendar.Shamsi2Miladi(cellDate).Split("/")
+            ' Converts the Persian solar date string in cellDate straight to a Gregorian Date.
+            chosenDate = SunCalendar.SunCalendar.Shamsi2MiladiD(cellDate)
 
         End If
-        _displayedDate = DD
+        _displayedDate = chosenDate
         RaiseEvent DayClick(sender, e)
         ' Parent must be the hosting Popup. _displayedDate is set first, so GregDate already holds
         ' the choice once the popup closes.
-        P = Parent
-        P.Close()
+        hostPopup = Parent
+        hostPopup.Close()
 
     End Sub
     Private Sub SetSelectedDate(ByVal e As System.DateTime)
@@ -179,11 +179,11 @@ Partial Public Class Picker
             Me.CellButton12.Text = MI + 10
         End If
         If _viewMode = ViewMode.Century Then
-            Dim S4() As String = Me.btnT.Text.Split("-")
+            Dim titleRange() As String = Me.btnT.Text.Split("-")
             ' The header "2020 - 2029" splits into "2020 " and " 2029". The implicit conversion of
             ' the first part gives 2020, so MI is 2000 and the cells run from "1990 - 1999" to
             ' "2100 - 2109".
-            Dim MI As Integer = (S4(0)) - ((S4(0)) Mod 100)
+            Dim MI As Integer = (titleRange(0)) - ((titleRange(0)) Mod 100)
             Me.btnT.Tag = MI
             Me.btnT.Text = MI & " - " & MI + 99
             Me.CellButton1.Text = MI - 10 & " - " & MI - 1
@@ -201,7 +201,6 @@ Partial Public Class Picker
         End If
     End Sub
     Private Sub SelectViewCell(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CellButton12.Click, CellButton11.Click, CellButton10.Click, CellButton9.Click, CellButton8.Click, CellButton7.Click, CellButton6.Click, CellButton5.Click, CellButton4.Click, CellButton3.Click, CellButton2.Click, CellButton1.Click
-        ' 0.1pro: set selected month
         If _viewMode = ViewMode.Year Then
             _viewMode = ViewMode.Month
             Me.tblViewer.ColumnStyles(1).Width = 100
@@ -285,10 +284,10 @@ Partial Public Class Picker
         ElseIf _viewMode = ViewMode.Century Then
             _viewMode = ViewMode.Decade
             Me.btnT.Text = sender.text
-            Dim S3() As String = Me.btnT.Text.Split("-")
+            Dim titleRange() As String = Me.btnT.Text.Split("-")
             ' A clicked range such as "2030 - 2039" yields MI 2030, and the grid is redrawn as the
             ' decade view for that range.
-            Dim MI As Integer = (S3(0)) - ((S3(0)) Mod 10)
+            Dim MI As Integer = (titleRange(0)) - ((titleRange(0)) Mod 10)
             Me.btnT.Text = MI & " - " & MI + 9
             Me.btnT.Tag = MI
             Me.CellButton1.Text = MI - 1

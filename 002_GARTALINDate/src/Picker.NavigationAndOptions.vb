@@ -17,7 +17,7 @@ Partial Public Class Picker
 #End Region
 
 
-#Region "Next / Pervious Operators"
+#Region "Next / Previous Operators"
     ''' <summary>
     ''' Handles the three forward buttons. In month view it steps one month in the active calendar;
     ''' otherwise it moves the year, decade or century shown in the title and the twelve cells.
