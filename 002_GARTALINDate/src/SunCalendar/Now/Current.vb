@@ -11,7 +11,7 @@ Namespace SunCalendar.Now
     ''' first row is for a 365-day year and the second for a 366-day year, so index 2 gives 59 or
     ''' 60.
     ''' </summary>
-    Private _gregorianDaysBeforeMonth As Integer(,) _
+    Private Days_Before_Month_MG As Integer(,) _
             = {{0, 31, 59, 90, 120, 151, 181, 212, 243, 273, 304, 334, 365},
                {0, 31, 60, 91, 121, 152, 182, 213, 244, 274, 305, 335, 366}}
     ''' <summary>
@@ -19,7 +19,7 @@ Namespace SunCalendar.Now
     ''' 30, then 29 or 30. The rows differ only in the year total at index 12. Month 8 reads index
     ''' 7, which is 216, so 1402/08/15 is day 231.
     ''' </summary>
-    Private _persianDaysBeforeMonth As Integer(,) = {{0, 31, 62, 93, 124, 155, 186, 216, 246, 276, 306, 336, 365},
+    Private Days_Before_Month_SH As Integer(,) = {{0, 31, 62, 93, 124, 155, 186, 216, 246, 276, 306, 336, 365},
                                            {0, 31, 62, 93, 124, 155, 186, 216, 246, 276, 306, 336, 366}}
 
     ''' <summary>
@@ -27,9 +27,9 @@ Namespace SunCalendar.Now
     ''' GetDayOfYear and GetDayName read it. DayOfYear and DayOfWeek therefore describe whichever
     ''' date was formatted last.
     ''' </summary>
-    Private _selectedYear As Integer
-    Private _selectedMonth As Integer
-    Private _selectedDay As Integer
+    Private Selected_Year As Integer
+    Private Selected_Month As Integer
+    Private Selected_Day As Integer
 
     Private Culture_SH As New CultureInfo("en-US")
     Private Hijri_Calendar_SH As New System.Globalization.HijriCalendar
@@ -134,7 +134,7 @@ Namespace SunCalendar.Now
     End Property
 
     ''' <summary>
-    ''' Needs _selectedYear, _selectedMonth and _selectedDay to already hold a date, as they
+    ''' Needs Selected_Year, Selected_Month and Selected_Day to already hold a date, as they
     ''' do after reading ShortDate or LongDate. They start at zero.
     ''' </summary>
     Public ReadOnly Property DayOfWeek() As Integer
@@ -234,7 +234,8 @@ Namespace SunCalendar.Now
             Dim b As Boolean = False
             ' Day 30 of month 12 is allowed only when the year is 1331 plus a multiple of four, as
             ' IsKabiseh has it. b keeps the result of the last comparison, which is against the last
-            ' year reached by stepping in fours. 1403 = 1331 + 72 allows day 30, and 1405 allows only 29.
+            ' year reached by stepping in fours. 1403 = 1331 + 72 allows day 30, and 1405 allows only
+            ' 29.
             For i As Integer = 1331 To CInt(Val(Year)) Step 4
                 If i = CDbl(Year) Then
                     b = True
@@ -299,8 +300,8 @@ Namespace SunCalendar.Now
 #Region " get Month/Day Name "
 
     ''' <summary>
-    ''' The first eight characters keep "yyyy/mm/", so the input must already be padded. WeekdayNumber values
-    ''' outside 1 to 7 give an empty string.
+    ''' The first eight characters keep "yyyy/mm/", so the input must already be padded.
+    ''' WeekdayNumber values outside 1 to 7 give an empty string.
     ''' </summary>
     Private Function GetDay(ByVal _date As String) As String
         '/*****************************************************/'
@@ -327,8 +328,8 @@ Namespace SunCalendar.Now
     End Function
 
     ''' <summary>
-    ''' Returns the weekday number as text, "1" to "7", or empty text when WeekdayNumber returns anything
-    ''' else.
+    ''' Returns the weekday number as text, "1" to "7", or empty text when WeekdayNumber returns
+    ''' anything else.
     ''' </summary>
     Private Function GetDayNum(ByVal _date As String) As String
         '/*****************************************************/'
@@ -417,14 +418,14 @@ Namespace SunCalendar.Now
 #Region " Day Of Year / Day Of Week "
 
     ''' <summary>
-    ''' Day of the year is the days before the month from _persianDaysBeforeMonth plus the day. The row
+    ''' Day of the year is the days before the month from Days_Before_Month_SH plus the day. The row
     ''' follows IsLeapYear, not IsKabiseh.
     ''' </summary>
     Private Function GetDayOfYear() As Integer
-        If IsLeapYear(_selectedYear) Then
-            Return _persianDaysBeforeMonth(1, _selectedMonth - 1) + _selectedDay
+        If IsLeapYear(Selected_Year) Then
+            Return Days_Before_Month_SH(1, Selected_Month - 1) + Selected_Day
         Else
-            Return _persianDaysBeforeMonth(0, _selectedMonth - 1) + _selectedDay
+            Return Days_Before_Month_SH(0, Selected_Month - 1) + Selected_Day
         End If
     End Function
 
@@ -434,15 +435,15 @@ Namespace SunCalendar.Now
     ''' year and 1380.
     ''' </summary>
     Private Function GetDayName() As Integer
-        Dim _count As Integer = _selectedYear - 1376 + DayOfYear
+        Dim _count As Integer = Selected_Year - 1376 + DayOfYear
         ' After 1380, one day is added for each leap year from 1380 up to the year before. For
         ' 1380 and earlier, one is subtracted for each leap year from the year through 1380.
-        If _selectedYear > 1380 Then
-            For i As Integer = 1380 To _selectedYear - 1
+        If Selected_Year > 1380 Then
+            For i As Integer = 1380 To Selected_Year - 1
                 If IsLeapYear(i) Then _count += 1
             Next
         Else
-            For i As Integer = _selectedYear To 1380
+            For i As Integer = Selected_Year To 1380
                 If IsLeapYear(i) Then _count -= 1
             Next
         End If
@@ -590,8 +591,8 @@ Namespace SunCalendar.Now
                 _esfandDays = 29
             End If
             Dim _total As Double = _day + _year + _monthDays + _extraDays + _esfandDays
-            ' Same mapping as WeekdayNumber: remainder 0 gives "6", remainder 1 gives "7" and any other r
-            ' gives r - 1. The text then picks the name below.
+            ' Same mapping as WeekdayNumber: remainder 0 gives "6", remainder 1 gives "7" and any
+            ' other r gives r - 1. The text then picks the name below.
             Selected_Day_We = CStr(_total Mod 7 - 1)
             If _total Mod 7 - 1 = -1 Then Selected_Day_We = CStr(6)
             If _total Mod 7 - 1 = 0 Then Selected_Day_We = CStr(7)
@@ -631,8 +632,8 @@ Namespace SunCalendar.Now
 
     ''' <summary>
     ''' Day number of a yyyy/mm/dd date, counted from year 1331. AddDays, SubtractDays, DateDiff and
-    ''' ConvertToMiladi use it, and GetToday and WeekdayNumber repeat the same arithmetic inline. Example:
-    ''' 1402/01/01 gives 1 + 25932 + 0 = 25933. Input failing IsValidShortDate shows a message box
+    ''' ConvertToMiladi use it, and GetToday and WeekdayNumber repeat the same arithmetic inline.
+    ''' Example: 1402/01/01 gives 1 + 25932 + 0 = 25933. Input failing IsValidShortDate shows a message box
     ''' and returns 0.
     ''' </summary>
     Private Function DateToLong(ByVal _date As String) As Long
@@ -1041,9 +1042,9 @@ Namespace SunCalendar.Now
 #Region " CONVERT SH. WeekdayNumber "
 
     Private Function WeekdayNumber(ByVal _shortdate As String) As Integer
-        Dim yearDays As Double
-        Dim monthIndex As Double
-        Dim dayOfMonth As Double
+        Dim _year As Double
+        Dim _month As Double
+        Dim _day As Double
         Dim DD As Double 'Count DAY
         Dim DD_Month As Double
         Dim DD_Esfand As Double
@@ -1051,24 +1052,24 @@ Namespace SunCalendar.Now
         '/***********************************/'
         _shortdate = GetYear(_shortdate) & "/" & GetMonth(_shortdate) & SSB
         If IsValidShortDate(_shortdate) = True Then
-            yearDays = CDbl(Mid(_shortdate, 1, 4))
-            monthIndex = CDbl(Mid(_shortdate, 6, 2)) - 1
-            dayOfMonth = CDbl(Mid(_shortdate, 9, 2))
-            yearDays -= 1331
-            yearDays *= 365
-            yearDays += Fix((CLng(yearDays) \ 365) / 4)
-            If IsKabiseh(Mid(_shortdate, 1, 4) & SB) = True Then yearDays -= 1
-            If monthIndex <= 6 Then DD = (monthIndex * 31)
-            If Val(monthIndex) >= 7 And Val(monthIndex) <= 11 Then
+            _year = CDbl(Mid(_shortdate, 1, 4))
+            _month = CDbl(Mid(_shortdate, 6, 2)) - 1
+            _day = CDbl(Mid(_shortdate, 9, 2))
+            _year -= 1331
+            _year *= 365
+            _year += Fix((CLng(_year) \ 365) / 4)
+            If IsKabiseh(Mid(_shortdate, 1, 4) & SB) = True Then _year -= 1
+            If _month <= 6 Then DD = (_month * 31)
+            If Val(_month) >= 7 And Val(_month) <= 11 Then
                 DD = 186
-                DD_Month = ((monthIndex - 6) * 30)
+                DD_Month = ((_month - 6) * 30)
             End If
-            If monthIndex = 12 Then
+            If _month = 12 Then
                 DD = 186
-                DD_Month = ((monthIndex - 6) * 30)
+                DD_Month = ((_month - 6) * 30)
                 DD_Esfand = 29
             End If
-            Dim _total As Double = dayOfMonth + yearDays + DD + DD_Month + DD_Esfand
+            Dim _total As Double = _day + _year + DD + DD_Month + DD_Esfand
             ' A remainder r of the count by 7 gives r - 1, except that 0 gives 6 and 1 gives 7.
             _result = CInt(_total Mod 7 - 1)
             If _total Mod 7 - 1 = -1 Then _result = 6
@@ -1279,37 +1280,37 @@ Namespace SunCalendar.Now
     End Function
 
     ''' <summary>
-    ''' Sets _selectedYear, _selectedMonth and _selectedDay before formatting. DayOfWeek and
+    ''' Sets Selected_Year, Selected_Month and Selected_Day before formatting. DayOfWeek and
     ''' DayOfYear read these fields, so the SA branch gets its weekday only because they are
     ''' assigned first. Val accepts unpadded parts: "1402/7/5" gives 1402, 7 and 5, and the SH
     ''' branch pads them back to "1402/07/05".
     ''' </summary>
     Private Function GetDate(ByVal _date As String, ByVal _ENUM_D As DateFormat2) As String
         '/********************************************/'
-        _selectedYear = CInt(Val(Get_YMD(_date, DatePart.Year_G)))
-        _selectedMonth = CInt(Val(Get_YMD(_date, DatePart.Month_G)))
-        _selectedDay = CInt(Val(Get_YMD(_date, DatePart.Day_G)))
+        Selected_Year = CInt(Val(Get_YMD(_date, DatePart.Year_G)))
+        Selected_Month = CInt(Val(Get_YMD(_date, DatePart.Month_G)))
+        Selected_Day = CInt(Val(Get_YMD(_date, DatePart.Day_G)))
         '/********************************************/'
         Select Case _ENUM_D
             Case DateFormat2.SA
                 ' An integer with no matching enum member prints as its digits through ToString.
                 Dim _Weekday As WeekDay = CType(DayOfWeek, WeekDay)
-                Dim _month_Arabi As MonthOfYear = CType(_selectedMonth, MonthOfYear)
-                GetDate = _Weekday.ToString & "-" & CStr(_selectedDay) & "-" & _month_Arabi.ToString & "-" & CStr(_selectedYear)
+                Dim _month_Arabi As MonthOfYear = CType(Selected_Month, MonthOfYear)
+                GetDate = _Weekday.ToString & "-" & CStr(Selected_Day) & "-" & _month_Arabi.ToString & "-" & CStr(Selected_Year)
             Case DateFormat2.SH
                 Dim out_month As String
-                If _selectedMonth < 10 Then
-                    out_month = "0" & _selectedMonth.ToString()
+                If Selected_Month < 10 Then
+                    out_month = "0" & Selected_Month.ToString()
                 Else
-                    out_month = _selectedMonth.ToString()
+                    out_month = Selected_Month.ToString()
                 End If
                 Dim out_day As String
-                If _selectedDay < 10 Then
-                    out_day = "0" & _selectedDay.ToString()
+                If Selected_Day < 10 Then
+                    out_day = "0" & Selected_Day.ToString()
                 Else
-                    out_day = _selectedDay.ToString()
+                    out_day = Selected_Day.ToString()
                 End If
-                GetDate = CStr(_selectedYear) & "/" & out_month & "/" & out_day
+                GetDate = CStr(Selected_Year) & "/" & out_month & "/" & out_day
         End Select
     End Function
 
